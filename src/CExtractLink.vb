@@ -1,0 +1,78 @@
+Imports System.Data.SqlClient
+Imports System.Security.Cryptography
+Imports Microsoft.VisualBasic
+Imports System.Runtime.InteropServices
+Imports FastColoredTextBoxNS.TextStyle
+Imports FastColoredTextBoxNS
+Imports FastColoredTextBoxNS.Style
+Imports System.Security.Permissions
+Imports System.Security
+Imports System.ComponentModel
+Imports System.Resources
+Imports Fenromex.Tools.DirectorySearch
+Imports Fenromex.Tools
+Partial Public Class CExtractLink
+    Public Event Changed(ByVal e As String)
+    Public Property DATA
+        Get
+            Return _data
+        End Get
+        Set(ByVal value)
+            _data = value
+            RaiseEvent Changed(_data)
+        End Set
+    End Property
+    Private _data As String
+    Private Sub VistaButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VistaButton1.Click
+        For Each it In (ExtractLinks(TextBox1.Text))
+            ' Each assignment raises Changed, once per link.
+            DATA = DATA & Chr(13) & Chr(10) & it
+        Next
+    End Sub
+
+    Private Sub VistaButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VistaButton2.Click
+        If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
+        ' Disabled so a second click can't call RunWorkerAsync while the worker is busy, which
+        ' would throw.
+        VistaButton2.Enabled = False
+        BackgroundWorker1.RunWorkerAsync()
+        ProgressIndicator1.AutoStart = True
+        AllEntered.Clear()
+    End Sub
+    Dim DATAS As String
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        ExtractAllLinks(Me, TextBox1.Text, CheckBox1.Checked, Nothing)
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Raised on the UI thread, so DATAS and the file are only touched there.
+    ''' </summary>
+    Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
+
+
+        ' Skips any link whose text already appears in DATAS. DATAS is never cleared, so this
+        ' holds across runs while the control lives.
+        If String.IsNullOrEmpty(DATAS) = False AndAlso DATAS.ToString.Contains(e.UserState) = True Then
+            Exit Sub
+        End If
+        DATAS = DATAS & Chr(13) & Chr(10) & e.UserState
+        ' Appends, so earlier file content is kept.
+        My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, Chr(13) & Chr(10) & e.UserState, True)
+    End Sub
+
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        ProgressIndicator1.AutoStart = False
+        VistaButton2.Enabled = True
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Percentage cycles 1 to 100: at 100 it resets to 0, then steps to 1.
+        If ProgressIndicator1.Percentage = 100 Then
+            ProgressIndicator1.Percentage = 0
+        End If
+
+        ProgressIndicator1.Percentage += 1
+    End Sub
+End Class

@@ -1,0 +1,51 @@
+Partial Class Frmmain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents NaviBand6 As Fenromex.NavigationBar.NaviBand
+    Friend WithEvents NaviBand7 As Fenromex.NavigationBar.NaviBand
+    Friend WithEvents NaviGroup6 As Fenromex.NavigationBar.NaviGroup
+    Friend WithEvents VistaButton12 As VistaButtonTest.VistaButton
+    Friend WithEvents Byletter1 As SelteMex.byletter
+    Friend WithEvents Bysplit1 As SelteMex.bysplit
+    Friend WithEvents CTrim1 As SelteMex.CTrim
+    Friend WithEvents VistaButton13 As VistaButtonTest.VistaButton
+    Friend WithEvents VistaButton14 As VistaButtonTest.VistaButton
+    Friend WithEvents Fnumber1 As SelteMex.Fnumber
+    Friend WithEvents CurrencyToText1 As SelteMex.CurrencyToText
+    Friend WithEvents NaviGroup7 As Fenromex.NavigationBar.NaviGroup
+    Friend WithEvents VistaButton15 As VistaButtonTest.VistaButton
+    Friend WithEvents VistaButton17 As VistaButtonTest.VistaButton
+    Friend WithEvents VistaButton18 As VistaButtonTest.VistaButton
+    Friend WithEvents CipherDecipher1 As SelteMex.CipherDecipher
+    Friend WithEvents MD51 As SelteMex.MD5
+    Friend WithEvents Ascee1 As SelteMex.ASCEE
+    Friend WithEvents VistaButton19 As VistaButtonTest.VistaButton
+    Friend WithEvents CSort1 As SelteMex.cSort
+    Friend WithEvents HexBox1 As Be.Windows.Forms.HexBox
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents NaviGroup8 As Fenromex.NavigationBar.NaviGroup
+    Friend WithEvents VistaButton20 As VistaButtonTest.VistaButton
+    Friend WithEvents NaviGroup9 As Fenromex.NavigationBar.NaviGroup
+    Friend WithEvents VistaButton22 As VistaButtonTest.VistaButton
+    Friend WithEvents Searcher1 As SelteMex.Searcher
+    Friend WithEvents VistaButton23 As VistaButtonTest.VistaButton
+    Friend WithEvents Ro2ob1 As SelteMex.Ro2ob
+    Friend WithEvents VistaButton24 As VistaButtonTest.VistaButton
+    Friend WithEvents VistaButton25 As VistaButtonTest.VistaButton
+    Friend WithEvents Ro2oL1 As SelteMex.Ro2oL
+    Friend WithEvents VistaButton26 As VistaButtonTest.VistaButton
+    Friend WithEvents Ro2oF1 As SelteMex.Ro2oF
+    Friend WithEvents VistaButton27 As VistaButtonTest.VistaButton
+    Friend WithEvents Ro2C1 As SelteMex.Ro2C
+    Friend WithEvents VistaButton28 As VistaButtonTest.VistaButton
+    Friend WithEvents Ro2oLL1 As SelteMex.Ro2oLL
+    Friend WithEvents Repeating1 As SelteMex.Repeating
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip3 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip4 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents NaviGroup4 As Fenromex.NavigationBar.NaviGroup
+End Class

@@ -1,0 +1,55 @@
+Partial Class Frmmain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents NaviBand1 As Fenromex.NavigationBar.NaviBand
+    Friend WithEvents NaviGroup1 As Fenromex.NavigationBar.NaviGroup
+    Friend WithEvents NaviGroup2 As Fenromex.NavigationBar.NaviGroup
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents WStext As FastColoredTextBoxNS.FastColoredTextBox
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents BckButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents NextButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ProbeLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents btnFixtext As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents PopUpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ItemAdder1 As ItemAdder
+    Friend WithEvents VistaButton2 As VistaButtonTest.VistaButton
+    Friend WithEvents VistaButton3 As VistaButtonTest.VistaButton
+    Friend WithEvents Numbers1 As Numbers
+    Friend WithEvents VistaButton1 As VistaButtonTest.VistaButton
+    Friend WithEvents VistaButton4 As VistaButtonTest.VistaButton
+    Friend WithEvents VistaButton5 As VistaButtonTest.VistaButton
+    Friend WithEvents Ro2m1 As Ro2m
+    Friend WithEvents Ro2o1 As Ro2o
+    Friend WithEvents NaviGroup3 As Fenromex.NavigationBar.NaviGroup
+    Friend WithEvents VistaButton7 As VistaButtonTest.VistaButton
+    Friend WithEvents VistaButton8 As VistaButtonTest.VistaButton
+    Friend WithEvents SplitText1 As SplitText
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SelectAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Letters1 As Letters
+    Friend WithEvents Ra2a1 As Ra2a
+    Friend WithEvents Convertor1 As Convertor
+    Friend WithEvents NaviGroup5 As Fenromex.NavigationBar.NaviGroup
+    Friend WithEvents VistaButton6 As VistaButtonTest.VistaButton
+    Friend WithEvents VistaButton10 As VistaButtonTest.VistaButton
+    Friend WithEvents VistaButton11 As VistaButtonTest.VistaButton
+    Friend WithEvents ByLine1 As byLine
+    Friend WithEvents VistaClock1 As CNPOPSOFT.Controls.VistaClock
+    Friend WithEvents NaviBand2 As Fenromex.NavigationBar.NaviBand
+    Friend WithEvents NaviBand3 As Fenromex.NavigationBar.NaviBand
+    Friend WithEvents NaviBar2 As Fenromex.NavigationBar.NaviBar
+    Friend WithEvents NaviBand5 As Fenromex.NavigationBar.NaviBand
+End Class
