@@ -66,7 +66,7 @@ Public Class CipherDecipher
                 char_num = (char_num + rnd_num) Mod 95
                 char_num = char_num + 32
 
-                to_text = to_text & Chr$(char_num)
+                to_text = to_text & Chr(char_num)
             End If
         Next i
     End Sub
@@ -92,7 +92,7 @@ Public Class CipherDecipher
                 If char_num < 0 Then char_num = char_num + 95
                 char_num = char_num + 32
 
-                to_text = to_text & Chr$(char_num)
+                to_text = to_text & Chr(char_num)
             End If
         Next i
     End Sub

@@ -46,18 +46,18 @@ Public Class cCSharpEvalProvider
     ''' <returns>Value as returned by the compiled code or an error text</returns>
     Public Function Eval(ByVal vbCode As String) As Object
 
-        Dim loCompiler As New CSharpCodeProvider()
+        Dim loCompiler As CodeDomProvider = CreateProvider()
         Dim loParameters As New CompilerParameters()
         Dim loAssembly As System.Reflection.Assembly
 
         Try
             '*** Start by adding any referenced assemblies
-            loParameters.ReferencedAssemblies.Add("system.dll")
-            loParameters.ReferencedAssemblies.Add("system.xml.dll")
-            loParameters.ReferencedAssemblies.Add("system.data.dll")
-            loParameters.ReferencedAssemblies.Add("system.windows.forms.dll")
-            loParameters.ReferencedAssemblies.Add("system.design.dll")
-            loParameters.ReferencedAssemblies.Add("system.drawing.dll")
+            loParameters.ReferencedAssemblies.Add("System.dll")
+            loParameters.ReferencedAssemblies.Add("System.Xml.dll")
+            loParameters.ReferencedAssemblies.Add("System.Data.dll")
+            loParameters.ReferencedAssemblies.Add("System.Windows.Forms.dll")
+            loParameters.ReferencedAssemblies.Add("System.Design.dll")
+            loParameters.ReferencedAssemblies.Add("System.Drawing.dll")
             loParameters.ReferencedAssemblies.Add("System.Deployment.dll")
 
             '*** Load the resulting assembly into memory
@@ -66,32 +66,7 @@ Public Class cCSharpEvalProvider
             Dim stringa As StringBuilder
             '*** Now compile the whole thing
             Dim loCompiled As CompilerResults
-            stringa = New StringBuilder("")
-
-            stringa.Append("using Microsoft.CSharp;" & vbCrLf)
-            stringa.Append("using System;" & vbCrLf)
-            stringa.Append("using System.Collections;" & vbCrLf)
-            stringa.Append("using System.Collections.Generic;" & vbCrLf)
-            stringa.Append("using System.Data;" & vbCrLf)
-            stringa.Append("using System.Diagnostics;" & vbCrLf)
-            stringa.Append("using System.Xml;" & vbCrLf)
-            stringa.Append("using System.IO;" & vbCrLf)
-            stringa.Append("using Microsoft;" & vbCrLf)
-            stringa.Append("using System.Text;" & vbCrLf)
-            stringa.Append("using System.Drawing;" & vbCrLf)
-            stringa.Append("using System.Windows.Forms;" & vbCrLf)
-            stringa.Append("using Microsoft.Win32;" & vbCrLf)
-
-
-            stringa.Append("namespace dValuate" & vbCrLf)
-            stringa.Append("{" & vbCrLf)
-            stringa.Append("	class EvalRunTime" & vbCrLf)
-            stringa.Append("	{" & vbCrLf)
-            ' vbCode is pasted verbatim between the class braces, so it must be complete member
-            ' declarations, not bare statements.
-            stringa.Append(vbCode & vbCrLf)
-            stringa.Append("	}" & vbCrLf)
-            stringa.Append("}" & vbCrLf)
+            stringa = New StringBuilder(WrapCode(vbCode))
 
             Debug.WriteLine(stringa.ToString)
             Dim toObject As Object = Nothing
@@ -146,6 +121,43 @@ Public Class cCSharpEvalProvider
             Return "{****Error****}"
         End Try
 
+    End Function
+
+    '*****************************************************************
+    Protected Overridable Function CreateProvider() As CodeDomProvider
+        Return New CSharpCodeProvider()
+    End Function
+
+    ''' <summary>
+    ''' vbCode wrapped in class dValuate.EvalRunTime, with the usual namespaces imported.
+    ''' </summary>
+    Protected Overridable Function WrapCode(ByVal vbCode As String) As String
+        Dim stringa As New StringBuilder("")
+        stringa.Append("using Microsoft.CSharp;" & vbCrLf)
+        stringa.Append("using System;" & vbCrLf)
+        stringa.Append("using System.Collections;" & vbCrLf)
+        stringa.Append("using System.Collections.Generic;" & vbCrLf)
+        stringa.Append("using System.Data;" & vbCrLf)
+        stringa.Append("using System.Diagnostics;" & vbCrLf)
+        stringa.Append("using System.Xml;" & vbCrLf)
+        stringa.Append("using System.IO;" & vbCrLf)
+        stringa.Append("using Microsoft;" & vbCrLf)
+        stringa.Append("using System.Text;" & vbCrLf)
+        stringa.Append("using System.Drawing;" & vbCrLf)
+        stringa.Append("using System.Windows.Forms;" & vbCrLf)
+        stringa.Append("using Microsoft.Win32;" & vbCrLf)
+
+
+        stringa.Append("namespace dValuate" & vbCrLf)
+        stringa.Append("{" & vbCrLf)
+        stringa.Append("	class EvalRunTime" & vbCrLf)
+        stringa.Append("	{" & vbCrLf)
+        ' vbCode is pasted verbatim between the class braces, so it must be complete member
+        ' declarations, not bare statements.
+        stringa.Append(vbCode & vbCrLf)
+        stringa.Append("	}" & vbCrLf)
+        stringa.Append("}" & vbCrLf)
+        Return stringa.ToString
     End Function
 
     '*****************************************************************

@@ -36,7 +36,7 @@ Module ConverNumber
 
         dec2Roman = ""
         ' StrDup repeats "M" once per thousand, so large values give long runs of M.
-        dec2Roman = StrDup(Hn, "M")
+        dec2Roman = StrDup(CInt(Hn), "M")
 
         ' Four hundreds become a subtractive pair: with a 500 they make 900 (CM), without one they
         ' make 400 (CD). The tens and ones blocks below follow the same rule.
@@ -47,7 +47,7 @@ Module ConverNumber
                 dec2Roman = dec2Roman & "CD"
             End If
         Else
-            dec2Roman = dec2Roman & StrDup(Qd, "D") & StrDup(Hs, "C")
+            dec2Roman = dec2Roman & StrDup(CInt(Qd), "D") & StrDup(CInt(Hs), "C")
         End If
 
 
@@ -58,7 +58,7 @@ Module ConverNumber
                 dec2Roman = dec2Roman & "XL"
             End If
         Else
-            dec2Roman = dec2Roman & StrDup(Td, "L") & StrDup(Temp, "X")
+            dec2Roman = dec2Roman & StrDup(CInt(Td), "L") & StrDup(CInt(Temp), "X")
         End If
 
 
@@ -69,7 +69,7 @@ Module ConverNumber
                 dec2Roman = dec2Roman & "IV"
             End If
         Else
-            dec2Roman = dec2Roman & StrDup(Res, "V") & StrDup(Rs, "I")
+            dec2Roman = dec2Roman & StrDup(CInt(Res), "V") & StrDup(CInt(Rs), "I")
         End If
     End Function
     Function Roman2Dec(ByVal propertext As String)

@@ -1292,7 +1292,7 @@ nexx:
         ElseIf Head = "StrDup" Then
             ' Val turns the count into a number, and StrDup repeats only the first character, so
             ' StrDup(3, "ab") gives aaa.
-            Rn = (StrDup(Val(Syara(0)), Syara(1)))
+            Rn = (StrDup(CInt(Val(Syara(0))), Syara(1)))
         ElseIf Head = "ubound" Then
             Rn = UBound(Syara(0))
 

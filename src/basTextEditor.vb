@@ -446,7 +446,7 @@ Module basTextEditor
     ''' </summary>
     Function fillbyzero(ByVal StrN As String, ByVal N As Long) As String
         If Len(StrN) < N Then
-            Return StrDup(N - Len(StrN), "0") & StrN
+            Return StrDup(CInt(N - Len(StrN)), "0") & StrN
         Else
             Return StrN
         End If
