@@ -1,0 +1,2 @@
+CREATE TABLE Groups ([ID] COUNTER CONSTRAINT PK_Groups PRIMARY KEY, [GroupName] TEXT(255), [description] MEMO, [lang] INTEGER);
+CREATE TABLE Codes ([PID] COUNTER CONSTRAINT PK_Codes PRIMARY KEY, [ID] INTEGER, [title] TEXT(255), [code] MEMO, [description] MEMO, [lang] INTEGER);
