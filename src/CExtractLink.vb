@@ -24,7 +24,7 @@ Partial Public Class CExtractLink
     End Property
     Private _data As String
     Private Sub VistaButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VistaButton1.Click
-        For Each it In (ExtractLinks(TextBox1.Text))
+        For Each it In If(ExtractLinks(TextBox1.Text), New List(Of String))
             ' Each assignment raises Changed, once per link.
             DATA = DATA & Chr(13) & Chr(10) & it
         Next

@@ -21,7 +21,7 @@ Public Class Cdownloadz
 
     Private Sub VistaButton1_Click(sender As System.Object, e As System.EventArgs) Handles VistaButton1.Click
         If BackgroundWorker1.IsBusy Then
-            BackgroundWorker1.CancelAsync()
+            Exit Sub
         End If
         ' With no links, nothing is asked or started.
         If DATA <> "" Then
@@ -80,14 +80,14 @@ Public Class Cdownloadz
         Return name
     End Function
     Private Sub BackgroundWorker1_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
-        ' Value takes a byte count, not a percentage, so it must stay within the Maximum set from
-        ' the file size.
-        ProgressBar1.Value = e.ProgressPercentage
-        Label3.Text = WebFileDownloader.FormatFileSize(e.ProgressPercentage) & " / " & WebFileDownloader.FormatFileSize(ProgressBar1.Maximum)
         ' Only size reports carry a UserState; byte-count reports leave it empty.
         If IsNumeric(e.UserState) Then
             ProgressBar1.Maximum = e.UserState
         End If
+        ' Value takes a byte count, not a percentage, so it must stay within the Maximum set from
+        ' the file size.
+        ProgressBar1.Value = e.ProgressPercentage
+        Label3.Text = WebFileDownloader.FormatFileSize(e.ProgressPercentage) & " / " & WebFileDownloader.FormatFileSize(ProgressBar1.Maximum)
 
     End Sub
     Private Sub _Downloader_AmountDownloadedChanged(ByVal sender As Object, ByVal iNewProgress As Long)
