@@ -66,8 +66,8 @@ Public Class CipherDecipher
                 char_num = (char_num + rnd_num) Mod 95
                 char_num = char_num + 32
 
-                to_text = to_text & Chr(char_num)
             End If
+            to_text = to_text & Chr(char_num)
         Next i
     End Sub
     Private Sub Decipher(ByVal password As String, ByVal from_text As String, ByRef to_text As String)
@@ -92,8 +92,8 @@ Public Class CipherDecipher
                 If char_num < 0 Then char_num = char_num + 95
                 char_num = char_num + 32
 
-                to_text = to_text & Chr(char_num)
             End If
+            to_text = to_text & Chr(char_num)
         Next i
     End Sub
     Private Function NumericPassword(ByVal password As String) As Long

@@ -297,7 +297,7 @@ Partial Public Class Frmmain
     End Sub
 
     Private Sub VistaButton14_Click(sender As System.Object, e As System.EventArgs) Handles VistaButton14.Click
-        Fnumber1.BringToFront()
+        CurrencyToText1.BringToFront()
     End Sub
 
     Private Sub VistaButton15_Click(sender As System.Object, e As System.EventArgs) Handles VistaButton15.Click

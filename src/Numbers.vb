@@ -39,10 +39,10 @@ Public Class Numbers
         End If
         If RadioHex.Checked = True Then
             ' Same leading-zero check as the decimal case, but the round trip goes through base
-            ' 16. If it changes the text, t becomes a run of zeros as long as the From text, and
-            ' fillbyzero receives it.
+            ' 16. If it changes the text, t becomes the length of the From text, and fillbyzero pads
+            ' each value to it.
             If txtfrom.Text <> ConverNumber.dec2baseN(ConverNumber.baseN2dec(txtfrom.Text, 16), 16) Then
-                t = StrDup(Len(txtfrom.Text), "0")
+                t = Len(txtfrom.Text)
             Else
                 t = 0
             End If
@@ -58,7 +58,7 @@ Public Class Numbers
         End If
         If RadioCustom.Checked = True Then
             If txtfrom.Text <> ConverNumber.dec2baseN(ConverNumber.baseN2dec(txtfrom.Text, TxtCustom.Text), TxtCustom.Text) Then
-                t = StrDup(Len(txtfrom.Text), "0")
+                t = Len(txtfrom.Text)
             Else
                 t = 0
             End If
@@ -74,7 +74,7 @@ Public Class Numbers
         End If
         If RadioOCT.Checked = True Then
             If txtfrom.Text <> ConverNumber.dec2baseN(ConverNumber.baseN2dec(txtfrom.Text, 8), 8) Then
-                t = StrDup(Len(txtfrom.Text), "0")
+                t = Len(txtfrom.Text)
             Else
                 t = 0
             End If
@@ -99,7 +99,7 @@ Public Class Numbers
         End If
         If RadioBin.Checked = True Then
             If txtfrom.Text <> Str(ConverNumber.dec2baseN(ConverNumber.baseN2dec(txtfrom.Text, 2), 2)) Then
-                t = StrDup(Len(txtfrom.Text), "0")
+                t = Len(txtfrom.Text)
             Else
                 t = 0
             End If

@@ -1823,7 +1823,7 @@ NextLine2:
                     MStr &= TextSplit(i) & vbNewLine
                 End If
             Next
-            MStr = Mid(MStr, 1, MStr.Length - 2)
+            MStr = Mid(MStr, 1, Math.Max(MStr.Length - 2, 0))
             Return MStr
         Catch ex As Exception
             Return a
@@ -1842,7 +1842,7 @@ NextLine2:
                 Else
                 End If
             Next
-            MStr = Mid(MStr, 1, MStr.Length - 2)
+            MStr = Mid(MStr, 1, Math.Max(MStr.Length - 2, 0))
             Return MStr
         Catch ex As Exception
             Return a
@@ -1862,7 +1862,7 @@ NextLine2:
                     MStr &= TextSplit(i) & vbNewLine
                 End If
             Next
-            MStr = Mid(MStr, 1, MStr.Length - 2)
+            MStr = Mid(MStr, 1, Math.Max(MStr.Length - 2, 0))
             Return MStr
         Catch ex As Exception
             Return a
@@ -1878,7 +1878,7 @@ NextLine2:
                 Else
                 End If
             Next
-            MStr = Mid(MStr, 1, MStr.Length - 2)
+            MStr = Mid(MStr, 1, Math.Max(MStr.Length - 2, 0))
             Return MStr
         Catch ex As Exception
             Return a

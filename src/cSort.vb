@@ -35,6 +35,6 @@ Public Class cSort
 
         ' Each assignment raises Changed, so one click reports twice.
         Me.DATA = Join(DATA, delim)
-        Me.DATA = Mid(Me.DATA, 3)
+        Me.DATA = Mid(Me.DATA, Len(delim) + 1)
     End Sub
 End Class
