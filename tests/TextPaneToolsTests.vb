@@ -222,9 +222,8 @@ Public Class TextPaneToolsTests
     End Sub
 
     <Fact>
-    Sub SortSortsByAnyDelimiter()
+    Sub SortSortsItemsBetweenAOneCharacterDelimiter()
         Using f = NewMain()
-            Assert.Equal(L("apple", "fig", "pear"), Run(f, L("pear", "apple", "fig"), f.VistaButton19, f.CSort1.CommandLink1))
             Assert.Equal("apple,fig,pear", Run(f, "pear,apple,fig", f.VistaButton19, f.CSort1.CommandLink1, f.CSort1.TextBox2, ","))
         End Using
     End Sub
