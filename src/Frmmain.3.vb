@@ -600,8 +600,7 @@ Partial Public Class Frmmain
         TmpV &= "A=""Find by""" & vbCrLf
         TmpV &= "B=""Replace With""" & vbCrLf
         For Each Line In Split(WStext.Text, vbCrLf)
-            ' The line is inserted exactly as typed, with no backslash doubling.
-            TmpV &= "I=""" & Line & """" & vbCrLf
+            TmpV &= "I=""" & Replace(Line, "\", "\\", 1, -1, CompareMethod.Binary) & """" & vbCrLf
             TmpV &= "FileRename(I,ReplaceText(GetFileName(I),A,B))" & vbCrLf
         Next
         TmpV &= "End Sub"
@@ -613,7 +612,7 @@ Partial Public Class Frmmain
         Dim TmpV$ = "SubMain:" & vbCrLf
 
         For Each Line In Split(WStext.Text, vbCrLf)
-            TmpV &= "I=""" & Line & """" & vbCrLf
+            TmpV &= "I=""" & Replace(Line, "\", "\\", 1, -1, CompareMethod.Binary) & """" & vbCrLf
             TmpV &= "FileRename(I,Ucase(GetFileName(I)))" & vbCrLf
         Next
         TmpV &= "End Sub"
@@ -623,12 +622,12 @@ Partial Public Class Frmmain
 
     Private Sub VistaButton39_Click(sender As Object, e As EventArgs) Handles VistaButton39.Click
         Dim TmpV$ = "SubMain:" & vbCrLf
-        ' Numbering starts at 1 for the first line. Two lines give FileRename(I,"1." &
-        ' GetExtension(I)) and then the same with "2.".
+        ' Numbering starts at 1 for the first line. Two lines give FileRename(I,"1" &
+        ' GetExtension(I)) and then the same with "2".
         Dim X& = 1
         For Each Line In Split(WStext.Text, vbCrLf)
-            TmpV &= "I=""" & Line & """" & vbCrLf
-            TmpV &= "FileRename(I,""" & X & ".""" & " & GetExtension(I))" & vbCrLf
+            TmpV &= "I=""" & Replace(Line, "\", "\\", 1, -1, CompareMethod.Binary) & """" & vbCrLf
+            TmpV &= "FileRename(I,""" & X & """" & " & GetExtension(I))" & vbCrLf
             X += 1
         Next
         TmpV &= "End Sub"
@@ -703,10 +702,10 @@ Partial Public Class Frmmain
         For Each Line In Split(WStext.Text, vbCrLf)
             TmpV &= "F=""" & Replace(Line, "\", "\\", 1, -1, CompareMethod.Binary) & """" & vbCrLf
             TmpV &= "I=Openfile(F)" & vbCrLf
-            TmpV &= "if: (IO.file.exists(I) andalso (instr(1,I,A)<>0))" & vbCrLf
+            TmpV &= "if: (IO.file.exists(F) andalso (instr(1,I,A)<>0))" & vbCrLf
             ' Matching entries are joined with a literal \n written into the script text. The
             ' result is handed over as Data once the loop ends.
-            TmpV &= "tmpData=tmpData & I & ""\n""" & vbCrLf
+            TmpV &= "tmpData=tmpData & F & ""\n""" & vbCrLf
             TmpV &= "fi" & vbCrLf
         Next
         TmpV &= "Data=tmpData" & vbCrLf

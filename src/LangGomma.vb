@@ -10,8 +10,8 @@ Public Class LangGomma
         Public Code As String
         Public Argments As List(Of ItemData)
     End Structure
-    Public Functions As List(Of LangGomma.FC)
-    Public Types As List(Of LangGomma.FC)
+    Public Functions As New List(Of LangGomma.FC)
+    Public Types As New List(Of LangGomma.FC)
     Dim _data As String
     ''' <summary>
     ''' Setting data while the worker runs sends the value through ReportProgress, and
@@ -394,11 +394,11 @@ nexx:
             If listofwords(i)(0) = "if:" Then
                 ' Gives the evaluator the current variable list before a condition is evaluated.
                 Veval.Varaible = Varaible
-                x = ifPro(code, x) + 1
+                x = ifPro(code, x)
 
             ElseIf listofwords(i)(0) = "for" Then
                 Veval.Varaible = Varaible
-                x = ForPro(code, x) + 1
+                x = ForPro(code, x)
 
 
             Else
@@ -465,7 +465,7 @@ nexx:
                     Continue For
                 End If
 
-                If Veval.ProcessCommand(i.Split(":")(1)) Then
+                If Veval.ProcessCommand(Split(i, ":", 2)(1)) Then
                     FindCon = True
                     pro = ""
                     Continue For
@@ -502,7 +502,7 @@ nexx:
             End If
             If listofwords(i)(0) = "if:" Then
                 C = C + 1
-                If Veval.ProcessCommand(Split(i, ":", 2, CompareMethod.Text)(1)) Then FindCon = True
+                If C = 1 AndAlso Veval.ProcessCommand(Split(i, ":", 2, CompareMethod.Text)(1)) Then FindCon = True
             End If
 
         Next
@@ -629,8 +629,9 @@ nexx:
                 Else
                     If Mid(Command, i, 1) = "." Or Mid(Command, i, 1) = " " Or Mid(Command, i, 1) = "&" Then 'size array
                         ' Only the last separator of a run makes a break, so "a" & b gives the two
-                        ' parts "a" and b with no empty parts between them.
-                        If Mid(Command, i + 1, 1) = "." Or Mid(Command, i + 1, 1) = " " Or Mid(Command, i + 1, 1) = "&" Then
+                        ' parts "a" and b with no empty parts between them; a run before the
+                        ' first part makes none.
+                        If Strx(UBound(Strx)) = "" Or Mid(Command, i + 1, 1) = "." Or Mid(Command, i + 1, 1) = " " Or Mid(Command, i + 1, 1) = "&" Then
 
                         Else
 
