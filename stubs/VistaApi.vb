@@ -13,6 +13,7 @@ Namespace Vista_Api
             End Get
             Set(value As String)
                 _description = value
+                TextAlign = If(String.IsNullOrEmpty(value), ContentAlignment.MiddleCenter, ContentAlignment.TopCenter)
                 Invalidate()
             End Set
         End Property
@@ -20,7 +21,7 @@ Namespace Vista_Api
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
             If Not String.IsNullOrEmpty(_description) Then
-                TextRenderer.DrawText(e.Graphics, _description, Font, New Rectangle(8, Height \ 2, Width - 16, Height \ 2), SystemColors.GrayText, TextFormatFlags.Left)
+                TextRenderer.DrawText(e.Graphics, _description, Font, New Rectangle(4, Height \ 2, Width - 8, Height \ 2), SystemColors.GrayText, TextFormatFlags.HorizontalCenter Or TextFormatFlags.WordBreak)
             End If
         End Sub
     End Class
