@@ -52,6 +52,15 @@ Public Class GommaTests
         End Using
     End Sub
 
+    <Fact>
+    Sub SortArrayBuiltInSortsTheLines()
+        Using f = NewMain()
+            Click(f.CommandLink1)
+            RunScript(f, Lines("SubMain:", "Data = SortArray(""pear\nApple\nfig"")", "End Sub"))
+            Assert.Equal(Lines("Apple", "fig", "pear"), f.WStext.Text)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A false if: with a true nested if: inside, an elseif: whose condition holds a colon, and the
     ''' line right after fi.
