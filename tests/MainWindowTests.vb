@@ -108,14 +108,36 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    ''' <summary>Answers the next file dialog with a path, as a user types it and presses the dialog's button.</summary>
+    Private Shared Sub AnswerFileDialog(ByVal file As String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.Modal)
+                               If box Is Nothing Then Exit Sub
+                               t.Dispose()
+                               Dim all = Descendants(box).ToList()
+                               all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                               all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
     <Fact>
-    Sub SaveWritesTheOpenFileAndSaveAsTarget()
-        Dim file As String = Path.Combine(TempFolder(), "notes.txt")
+    Sub OpenSaveAndSaveAsGoThroughTheFileOfTheDialog()
+        Dim dir As String = TempFolder()
+        IO.File.WriteAllText(Path.Combine(dir, "in.txt"), "from disk")
         Using f = NewMain()
-            f.WStext.Text = "saved text"
-            f.OpenFileDialog1.FileName = file
+            AnswerFileDialog(Path.Combine(dir, "in.txt"))
+            Click(f.OpenFileToolStripMenuItem)
+            Assert.Equal("from disk", f.WStext.Text)
+            f.WStext.Text = "changed"
             Click(f.SaveToolStripMenuItem)
-            Assert.Equal("saved text", IO.File.ReadAllText(file))
+            Assert.Equal("changed", IO.File.ReadAllText(Path.Combine(dir, "in.txt")))
+            f.OpenFileDialog1.FileName = ""
+            AnswerFileDialog(Path.Combine(dir, "out.txt"))
+            Click(f.SaveToolStripMenuItem)
+            Assert.Equal("changed", IO.File.ReadAllText(Path.Combine(dir, "out.txt")))
+            Assert.Equal(Path.Combine(dir, "out.txt"), f.OpenFileDialog1.FileName)
         End Using
     End Sub
 
