@@ -26,14 +26,15 @@ Namespace Vista_Api
         End Sub
     End Class
 
-    Public Class OpenFileDialog
+    ''' <summary>Open and Save dialogs: FileName and Filter handed to the WinForms dialog T.</summary>
+    Public MustInherit Class FileDialog(Of T As {System.Windows.Forms.FileDialog, New})
         Inherits System.ComponentModel.Component
 
         Public Property FileName As String = ""
         Public Property Filter As String
 
         Public Function ShowDialog() As DialogResult
-            Using d As New System.Windows.Forms.OpenFileDialog()
+            Using d As New T()
                 d.FileName = FileName
                 If Not String.IsNullOrEmpty(Filter) Then d.Filter = Filter
                 ShowDialog = d.ShowDialog()
@@ -42,20 +43,12 @@ Namespace Vista_Api
         End Function
     End Class
 
+    Public Class OpenFileDialog
+        Inherits FileDialog(Of System.Windows.Forms.OpenFileDialog)
+    End Class
+
     Public Class SaveFileDialog
-        Inherits System.ComponentModel.Component
-
-        Public Property FileName As String = ""
-        Public Property Filter As String
-
-        Public Function ShowDialog() As DialogResult
-            Using d As New System.Windows.Forms.SaveFileDialog()
-                d.FileName = FileName
-                If Not String.IsNullOrEmpty(Filter) Then d.Filter = Filter
-                ShowDialog = d.ShowDialog()
-                If ShowDialog <> DialogResult.Cancel Then FileName = d.FileName
-            End Using
-        End Function
+        Inherits FileDialog(Of System.Windows.Forms.SaveFileDialog)
     End Class
 
     Public Class FolderBrowserDialog
