@@ -6,17 +6,10 @@ Public Class CodeToolsTests
         Dim d = f.CodDatabase1
         Assert.Same(d, f.SplitContainer2.Panel1.Controls(0))
         For Each answer In answers
-            Dim t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   Dim box = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.Modal)
-                                   If box Is Nothing Then Exit Sub
-                                   t.Stop()
-                                   box.Controls.OfType(Of TextBox)().First().Text = answer
-                                   box.AcceptButton.PerformClick()
-                               End Sub
-            t.Start()
-            Click(d.BcButton1)
-            t.Dispose()
+            ClickAnswering(d.BcButton1, Sub(box)
+                                            box.Controls.OfType(Of TextBox)().First().Text = answer
+                                            box.AcceptButton.PerformClick()
+                                        End Sub)
         Next
         Return d
     End Function

@@ -108,18 +108,13 @@ Public Class MainWindowTests
         End Using
     End Sub
 
-    ''' <summary>Answers the next file dialog with a path, as a user types it and presses the dialog's button.</summary>
-    Private Shared Sub AnswerFileDialog(ByVal file As String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim box = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.Modal)
-                               If box Is Nothing Then Exit Sub
-                               t.Dispose()
-                               Dim all = Descendants(box).ToList()
-                               all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-                               all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
-                           End Sub
-        t.Start()
+    ''' <summary>Clicks a menu item and answers its file dialog with a path, as a user types it and presses the dialog's button.</summary>
+    Private Shared Sub ClickAnsweringFileDialog(ByVal item As Object, ByVal file As String)
+        ClickAnswering(item, Sub(box)
+                                 Dim all = Descendants(box).ToList()
+                                 all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                 all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                             End Sub)
     End Sub
 
     <Fact>
@@ -127,15 +122,13 @@ Public Class MainWindowTests
         Dim dir As String = TempFolder()
         IO.File.WriteAllText(Path.Combine(dir, "in.txt"), "from disk")
         Using f = NewMain()
-            AnswerFileDialog(Path.Combine(dir, "in.txt"))
-            Click(f.OpenFileToolStripMenuItem)
+            ClickAnsweringFileDialog(f.OpenFileToolStripMenuItem, Path.Combine(dir, "in.txt"))
             Assert.Equal("from disk", f.WStext.Text)
             f.WStext.Text = "changed"
             Click(f.SaveToolStripMenuItem)
             Assert.Equal("changed", IO.File.ReadAllText(Path.Combine(dir, "in.txt")))
             f.OpenFileDialog1.FileName = ""
-            AnswerFileDialog(Path.Combine(dir, "out.txt"))
-            Click(f.SaveToolStripMenuItem)
+            ClickAnsweringFileDialog(f.SaveToolStripMenuItem, Path.Combine(dir, "out.txt"))
             Assert.Equal("changed", IO.File.ReadAllText(Path.Combine(dir, "out.txt")))
             Assert.Equal(Path.Combine(dir, "out.txt"), f.OpenFileDialog1.FileName)
         End Using

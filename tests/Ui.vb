@@ -22,6 +22,20 @@ Module Ui
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Clicks c and answers the modal box the click opens, as a user fills it in.</summary>
+    Sub ClickAnswering(ByVal c As Object, ByVal answer As Action(Of Form))
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   Dim box = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.Modal)
+                                   If box Is Nothing Then Exit Sub
+                                   t.Stop()
+                                   answer(box)
+                               End Sub
+            t.Start()
+            Click(c)
+        End Using
+    End Sub
+
     ''' <summary>Types text into an editor: a key goes down, the text changes, the key comes up.</summary>
     Sub Type(ByVal editor As Control, ByVal text As String)
         Dim inner As Control = If(editor.Controls.Count > 0, editor.Controls(0), editor)
