@@ -334,10 +334,10 @@ Module ConverNumber
 
         ' The unit name is dropped when the whole part is 0 and becomes the plural name when it is
         ' above 1. The cents name follows the same rule.
-        UnitCurr = IIf(CInt(Left(t, 15)) = 0, "", UnitCurr).ToString
+        UnitCurr = IIf(CLng(Left(t, 15)) = 0, "", UnitCurr).ToString
         DecCurr = IIf(CInt(Right(t, 2)) = 0, "", DecCurr).ToString
 
-        UnitCurr = IIf(CInt(Left(t, 15)) > 1, UnitsCurr, UnitCurr).ToString
+        UnitCurr = IIf(CLng(Left(t, 15)) > 1, UnitsCurr, UnitCurr).ToString
         DecCurr = IIf(CInt(Right(t, 2)) > 1, DecsCurr, DecCurr).ToString
 
         ' " AND" joins the two parts only when both the whole part and the cents are nonzero.

@@ -45,8 +45,19 @@ Partial Public Class Frmmain
         For Each com In SplitContainer2.Panel1.Controls
             Tcolonc.Add(com)
         Next
+        ' The tools split these lists on CRLF, which a typed Enter gives on Windows but not on Mono.
+        For Each box In {PRo2o1.TextBox13, PRo2o1.TextBox14, Ro2m1.TextBox14, GrJoin1.TextBox6, GrJoin1.TextBox7}
+            AddHandler box.KeyDown, AddressOf ListBox_KeyDown
+        Next
         NaviBar2.ActiveBand = NaviBand1
         NaviBar2.VisibleLargeButtons = My.Settings.ButShow
+    End Sub
+    ''' <summary>A typed Enter in a tool's list box puts CRLF in, as on Windows.</summary>
+    Private Sub ListBox_KeyDown(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then
+            sender.SelectedText = vbCrLf
+            e.SuppressKeyPress = True
+        End If
     End Sub
     Private Sub SplitContainer1_SplitterMoved(sender As System.Object, e As System.Windows.Forms.SplitterEventArgs) Handles SplitContainer1.SplitterMoved
         My.Settings.SplitDelimeter = SplitContainer1.SplitterDistance

@@ -67,4 +67,9 @@ Public Class GrSplit
             End Try
         End If
     End Sub
+
+    Private Sub RadioButton7_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioButton7.CheckedChanged
+        ' The text that "Print" writes is typed here, so the box shows only while Print is chosen.
+        TextBox12.Visible = RadioButton7.Checked
+    End Sub
 End Class

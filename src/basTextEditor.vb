@@ -356,7 +356,7 @@ Module basTextEditor
         Dim MStr = ""
         If TextA.Contains(oldvalue1) And TextA.Contains(oldvalue2) Then
             Dim SplitText() As String = Split(TextA, oldvalue1)
-            For i As Long = 0 To UBound(SplitText)
+            For i As Long = 1 To UBound(SplitText)
                 If SplitText(i).Contains(oldvalue2) Then
                     Dim SplitText2() As String = Split(SplitText(i), oldvalue2)
                     SplitText2(0) = newvalue

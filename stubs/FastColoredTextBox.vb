@@ -151,9 +151,8 @@ Namespace FastColoredTextBoxNS
         Public Property LeftBracket As Char = ChrW(0)
         Public Property RightBracket As Char = ChrW(0)
         Public Property CommentPrefix As String = "//"
-        ' Shadowed and only kept, so the control neither scrolls itself nor shrinks to its content.
+        ' Shadowed and only kept, so the control does not scroll itself.
         Public Shadows Property AutoScrollMinSize As Size
-        Public Shadows Property AutoSize As Boolean
 
         ' Colours, the context menu and focus go on to the inner text area.
         Protected Overrides Sub OnBackColorChanged(e As EventArgs)

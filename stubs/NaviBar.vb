@@ -17,7 +17,6 @@ Namespace Fenromex.NavigationBar
         End Class
         Private _active As NaviBand
         Private _large As Integer
-        Private _showMore As Boolean = True
         Private _hits As New List(Of Hit), _hot As Hit, _buttonsTop As Integer
         Private ReadOnly _tip As New ToolTip()
         Private ReadOnly _menu As New ContextMenuStrip()
@@ -55,17 +54,8 @@ Namespace Fenromex.NavigationBar
                 Invalidate()
             End Set
         End Property
-        ''' <summary>Shows a "»" cell at the end of the small strip that opens the large-button menu.</summary>
-        Public Property ShowMoreOptionsButton As Boolean
-            Get
-                Return _showMore
-            End Get
-            Set(value As Boolean)
-                _showMore = value
-                PerformLayout()
-                Invalidate()
-            End Set
-        End Property
+        ''' <summary>Kept for the designer; this stand-in draws no options button.</summary>
+        Public Property ShowMoreOptionsButton As Boolean = True
         ''' <summary>Kept for the designer; this stand-in draws no collapse button.</summary>
         Public Property ShowCollapseButton As Boolean = True
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -93,20 +83,19 @@ Namespace Fenromex.NavigationBar
             If _active Is Nothing AndAlso bs.Count > 0 Then _active = bs(0)
             ' Large buttons give way to the client area when the bar is short.
             Dim nLarge = Math.Min(_large, bs.Count)
-            Dim strip = If(bs.Count > nLarge OrElse _showMore, StripH, 0)
+            Dim strip = If(bs.Count > nLarge, StripH, 0)
             nLarge = Math.Max(0, Math.Min(nLarge, (h - HeaderH - strip - MinClient) \ LargeH))
-            strip = If(bs.Count > nLarge OrElse _showMore, StripH, 0)
+            strip = If(bs.Count > nLarge, StripH, 0)
             _hits.Clear()
             _buttonsTop = h - strip - nLarge * LargeH
             For i = 0 To nLarge - 1
                 _hits.Add(New Hit With {.R = New Rectangle(0, _buttonsTop + i * LargeH, w, LargeH), .Band = bs(i), .Large = True})
             Next
             Dim smalls As New List(Of NaviBand)(bs.Skip(nLarge))
-            If _showMore Then smalls.Add(Nothing) ' the "»" options cell
             If smalls.Count > 0 Then
                 Dim cw = Math.Max(1, Math.Min(36, w \ smalls.Count))
                 For i = 0 To smalls.Count - 1
-                    Dim x = If(smalls(i) Is Nothing, If(Rtl, 0, w - cw), If(Rtl, w - (i + 1) * cw, i * cw))
+                    Dim x = If(Rtl, w - (i + 1) * cw, i * cw)
                     _hits.Add(New Hit With {.R = New Rectangle(x, h - strip, cw, strip), .Band = smalls(i)})
                 Next
             End If
@@ -134,13 +123,13 @@ Namespace Fenromex.NavigationBar
                 Dim r = ht.R
                 If r.Width <= 0 OrElse r.Height <= 0 Then Continue For
                 Dim c1 = Color.White, c2 = Color.LightSteelBlue
-                If ht.Band IsNot Nothing AndAlso ht.Band Is _active Then c1 = Color.LightYellow : c2 = Color.Orange
+                If ht.Band Is _active Then c1 = Color.LightYellow : c2 = Color.Orange
                 If ht Is _hot Then c1 = Color.White : c2 = Color.Gold
                 Using br As New LinearGradientBrush(r, c1, c2, LinearGradientMode.Vertical)
                     g.FillRectangle(br, r)
                 End Using
                 g.DrawRectangle(SystemPens.ControlDark, r.X, r.Y, r.Width - 1, r.Height - 1)
-                Dim img = If(ht.Band Is Nothing, Nothing, ht.Band.SmallImage)
+                Dim img = ht.Band.SmallImage
                 If ht.Large Then
                     Dim ir As New Rectangle(If(Rtl, r.Right - 24, r.X + 6), r.Y + (r.Height - 16) \ 2, 16, 16)
                     If img IsNot Nothing Then g.DrawImage(img, ir)
@@ -151,8 +140,7 @@ Namespace Fenromex.NavigationBar
                 ElseIf img IsNot Nothing Then
                     g.DrawImage(img, New Rectangle(r.X + (r.Width - 16) \ 2, r.Y + (r.Height - 16) \ 2, 16, 16))
                 Else
-                    Dim s = If(ht.Band Is Nothing, "»", Strings.Left(ht.Band.Text, 2))
-                    TextRenderer.DrawText(g, s, Font, r, Color.Black, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+                    TextRenderer.DrawText(g, Strings.Left(ht.Band.Text, 2), Font, r, Color.Black, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
                 End If
             Next
             g.DrawRectangle(SystemPens.ControlDark, 0, 0, w - 1, h - 1)
@@ -165,7 +153,7 @@ Namespace Fenromex.NavigationBar
             Dim ht = HitAt(e.Location)
             If ht Is _hot Then Return
             _hot = ht
-            _tip.SetToolTip(Me, If(ht Is Nothing, Nothing, If(ht.Band Is Nothing, "Configure buttons", ht.Band.Text)))
+            _tip.SetToolTip(Me, If(ht Is Nothing, Nothing, ht.Band.Text))
             Invalidate()
         End Sub
         Protected Overrides Sub OnMouseLeave(e As EventArgs)
@@ -179,12 +167,8 @@ Namespace Fenromex.NavigationBar
             If e.Button = MouseButtons.Right AndAlso e.Y >= _buttonsTop Then
                 _menu.Show(Me, e.Location)
             ElseIf e.Button = MouseButtons.Left AndAlso ht IsNot Nothing Then
-                If ht.Band Is Nothing Then
-                    _menu.Show(Me, e.Location)
-                Else
-                    ActiveBand = ht.Band
-                    ht.Band.RaiseClick()
-                End If
+                ActiveBand = ht.Band
+                ht.Band.RaiseClick()
             End If
         End Sub
     End Class
@@ -251,6 +235,9 @@ Namespace Fenromex.NavigationBar
             Set(value As Boolean)
                 _expanded = value
                 Height = If(value, FullHeight(), HeaderH)
+                ' The scrolling parent sizes its scroll range before its docking moves the groups
+                ' below this one, so it lays out again once they stand where they belong.
+                If Parent IsNot Nothing Then Parent.PerformLayout()
                 Invalidate()
             End Set
         End Property
@@ -263,6 +250,7 @@ Namespace Fenromex.NavigationBar
                 If _expanded Then Height = FullHeight()
             End Set
         End Property
+        ''' <summary>Kept for the designer; this stand-in shows no header menu.</summary>
         Public Property HeaderContextMenuStrip As ContextMenuStrip
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -304,12 +292,7 @@ Namespace Fenromex.NavigationBar
         End Sub
         Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
             MyBase.OnMouseUp(e)
-            If e.Y >= HeaderH Then Return
-            If e.Button = MouseButtons.Left Then
-                Expanded = Not _expanded
-            ElseIf e.Button = MouseButtons.Right AndAlso HeaderContextMenuStrip IsNot Nothing Then
-                HeaderContextMenuStrip.Show(Me, e.Location)
-            End If
+            If e.Y < HeaderH AndAlso e.Button = MouseButtons.Left Then Expanded = Not _expanded
         End Sub
     End Class
 

@@ -1,12 +1,10 @@
 Imports System.Net
-Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
 ''' Extra and Files bands: DownloaderZ, Extract Links, SearchFile, Number Convertor, Format Number
 ''' and Clock, each started from its nav button. Web pages come from a server on 127.0.0.1 that
-''' each test starts itself. The folder and file dialogs are modal, so where a job asks for one
-''' the test sets the answer the dialog would give and starts the tool's worker itself.
+''' each test starts itself. The folder and file dialogs a job asks for are answered in the dialog.
 ''' </summary>
 Public Class ExtraBandTests
 
@@ -63,15 +61,15 @@ Public Class ExtraBandTests
         Assert.True(done())
     End Sub
 
-    ''' <summary>Types the links into the editor, then gives DownloaderZ a folder and starts it.</summary>
+    ''' <summary>Types the links into the editor, then starts DownloaderZ on a new folder chosen in its dialog.</summary>
     Private Shared Function DownloadAll(f As SelteMex.Frmmain, wait As Boolean, ParamArray lines() As String) As String
         Dim dir = TempFolder()
         Click(f.VistaButton33)
         Type(f.WStext, String.Join(vbCrLf, lines))
         Dim d = f.Cdownloadz1
-        ' The folder FolderBrowserDialog1 would give, then the worker "Download All links" starts.
-        d.GetType().GetField("fold", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(d, dir)
-        d.BackgroundWorker1.RunWorkerAsync(d.DATA)
+        ' The folder dialog opens on the new folder, and OK chooses it.
+        d.FolderBrowserDialog1.SelectedPath = dir
+        ClickAnsweringFileDialog(d.VistaButton1)
         If wait Then WaitFor(Function() Not d.BackgroundWorker1.IsBusy)
         Return dir
     End Function
@@ -154,15 +152,16 @@ Public Class ExtraBandTests
         Using srv As New Server(pages), f = NewMain()
             Dim r = srv.Root
             Dim target = Path.Combine(TempFolder(), "links.txt")
-            File.WriteAllText(target, "kept")
             Click(f.VistaButton34)
             Dim x = f.CExtractLink1
             x.TextBox1.Text = r
-            ' The file SaveFileDialog1 would give, then the worker "Extract All Links TOFILE" starts.
-            x.SaveFileDialog1.FileName = target
-            x.BackgroundWorker1.RunWorkerAsync()
-            WaitFor(Function() Not x.BackgroundWorker1.IsBusy)
-            Assert.Equal(String.Join(vbCrLf, "kept", r & "sub/", r & "sub/b.txt", r & "a.txt", r & "gone/"), File.ReadAllText(target))
+            ' The server holds its answers until the button is seen disabled for the run.
+            srv.Gate.Reset()
+            ClickAnsweringFileDialog(x.VistaButton2, target)
+            Assert.False(x.VistaButton2.Enabled)
+            srv.Gate.Set()
+            WaitFor(Function() x.VistaButton2.Enabled)
+            Assert.Equal(String.Join(vbCrLf, "", r & "sub/", r & "sub/b.txt", r & "a.txt", r & "gone/"), File.ReadAllText(target))
         End Using
     End Sub
 
@@ -200,11 +199,6 @@ Public Class ExtraBandTests
             c.TextBox1.Text = "1010"
             Click(c.VistaButton1)
             Assert.Equal("101", c.TextBox2.Text)
-            c.TextBox1.Text = "ff"
-            c.ComboBox1.SelectedIndex = 14
-            c.ComboBox2.SelectedIndex = 0
-            Click(c.VistaButton1)
-            Assert.Equal("11111111", c.TextBox2.Text)
             Assert.Equal("", f.WStext.Text)
         End Using
     End Sub

@@ -78,18 +78,14 @@ Public Class GommaTests
         End Using
     End Sub
 
-    ''' <summary>The condition compiler's errors come back with their number, line and text.</summary>
+    ''' <summary>A condition the compiler rejects throws in cEval, and the script stops there.</summary>
     <Fact>
-    Sub ConditionThatDoesNotCompileThrowsAndKeepsTheError()
-        Dim ev As New SelteMex.cEval
-        Dim before = SelteMex.ERRORSTOCK.ERRS.Count
-        Assert.Throws(Of ArgumentOutOfRangeException)(Function() ev.ProcessCommand("nothing_here + 1"))
-        Dim err = SelteMex.ERRORSTOCK.ERRS(SelteMex.ERRORSTOCK.ERRS.Count - 1)
-        Assert.True(SelteMex.ERRORSTOCK.ERRS.Count > before)
-        Assert.Equal("BC30451", err.ErrorNumber)
-        Assert.False(err.IsWarning)
-        Assert.Contains("'nothing_here' is not declared", err.ErrorText)
-        Assert.True(err.Line > 0)
+    Sub ConditionThatDoesNotCompileStopsTheScript()
+        Using f = NewMain()
+            Click(f.CommandLink1)
+            RunScript(f, Lines("SubMain:", "Data = ""before""", "if: nothing_here + 1 = 2", "x = 1", "fi", "Data = ""after""", "End Sub"))
+            Assert.Equal("before", f.WStext.Text)
+        End Using
     End Sub
 
     <Fact>

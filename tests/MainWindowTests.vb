@@ -108,15 +108,6 @@ Public Class MainWindowTests
         End Using
     End Sub
 
-    ''' <summary>Clicks a menu item and answers its file dialog with a path, as a user types it and presses the dialog's button.</summary>
-    Private Shared Sub ClickAnsweringFileDialog(ByVal item As Object, ByVal file As String)
-        ClickAnswering(item, Sub(box)
-                                 Dim all = Descendants(box).ToList()
-                                 all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-                                 all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
-                             End Sub)
-    End Sub
-
     <Fact>
     Sub OpenSaveAndSaveAsGoThroughTheFileOfTheDialog()
         Dim dir As String = TempFolder()
@@ -186,8 +177,4 @@ Public Class MainWindowTests
             Next
         End Using
     End Sub
-
-    Private Shared Function Descendants(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Descendants(x)))
-    End Function
 End Class

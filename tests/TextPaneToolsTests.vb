@@ -93,6 +93,16 @@ Public Class TextPaneToolsTests
         End Using
     End Sub
 
+    <Fact>
+    Sub ByNumberSpellsBillionsInTheEditorAndTheBox()
+        Using f = NewMain()
+            Assert.Equal("Five billion only", Run(f, "5000000000", f.VistaButton14, f.CurrencyToText1.CommandLink1))
+            f.CurrencyToText1.TextBox29.Text = "5000000000"
+            Click(f.CurrencyToText1.VistaButton1)
+            Assert.Equal("Five billion only", f.CurrencyToText1.TextBox30.Text)
+        End Using
+    End Sub
+
     ' ---- Issue 7: Add Managed ----
 
     <Fact>
@@ -126,9 +136,29 @@ Public Class TextPaneToolsTests
     End Sub
 
     <Fact>
+    Sub ParallelReplaceTakesListsTypedWithEnter()
+        Using f = NewMain()
+            Click(f.VistaButton36)
+            TypeKeys(f.PRo2o1.TextBox13, "red" & vbCr & "pear")
+            TypeKeys(f.PRo2o1.TextBox14, "blue" & vbCr & "plum")
+            Assert.Equal(L("red", "pear"), f.PRo2o1.TextBox13.Text)
+            f.WStext.Text = "red pear"
+            Click(f.PRo2o1.VistaButton2)
+            Assert.Equal("blue plum", f.WStext.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Sub ReplaceBetweenKeepsTheMarkers()
         Using f = NewMain()
             Assert.Equal(L("a[Z]b", "c[Z]d"), Run(f, L("a[x]b", "c[yy]d"), f.VistaButton23, f.Ro2ob1.VistaButton2, f.Ro2ob1.TextBox13, "[", f.Ro2ob1.TextBox1, "]", f.Ro2ob1.TextBox14, "Z"))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub ReplaceBetweenLeavesTextBeforeTheFirstStartMarker()
+        Using f = NewMain()
+            Assert.Equal("note) a(#) b(#)", Run(f, "note) a(1) b(2)", f.VistaButton23, f.Ro2ob1.VistaButton2, f.Ro2ob1.TextBox13, "(", f.Ro2ob1.TextBox1, ")", f.Ro2ob1.TextBox14, "#"))
         End Using
     End Sub
 
@@ -271,6 +301,14 @@ Public Class TextPaneToolsTests
     Sub GroupSplitKeepsOneFieldPerLine()
         Using f = NewMain()
             Assert.Equal(L("b", "e", ""), Run(f, L("a:b:c", "d:e", "f"), f.VistaButton30, f.GrSplit1.CommandLink1, f.GrSplit1.TextBox11, "1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub GroupSplitPrintsTheTypedTextWhereTheFieldIsMissing()
+        Using f = NewMain()
+            Assert.Equal(L("b", "none"), Run(f, L("a:b", "c"), f.VistaButton30, f.GrSplit1.CommandLink1, f.GrSplit1.TextBox11, "1", f.GrSplit1.RadioButton7, True, f.GrSplit1.TextBox12, "none"))
+            Assert.True(f.GrSplit1.TextBox12.Visible)
         End Using
     End Sub
 

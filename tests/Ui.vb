@@ -36,6 +36,24 @@ Module Ui
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Clicks c and answers its file dialog with a path, as a user types it and presses Open or
+    ''' Save. A folder dialog, given no path, is answered OK on the folder it opens on.
+    ''' </summary>
+    Sub ClickAnsweringFileDialog(ByVal c As Object, Optional ByVal file As String = Nothing)
+        ClickAnswering(c, Sub(box)
+                              Dim all = Descendants(box).ToList()
+                              For Each name In all.OfType(Of ComboBox)().Where(Function(x) file IsNot Nothing AndAlso x.DropDownStyle = ComboBoxStyle.DropDown)
+                                  name.Text = file
+                              Next
+                              all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save" OrElse b.Text = "OK").PerformClick()
+                          End Sub)
+    End Sub
+
+    Function Descendants(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Descendants(x)))
+    End Function
+
     ''' <summary>Types text into an editor: a key goes down, the text changes, the key comes up.</summary>
     Sub Type(ByVal editor As Control, ByVal text As String)
         Dim inner As Control = If(editor.Controls.Count > 0, editor.Controls(0), editor)
@@ -43,6 +61,23 @@ Module Ui
         keyEvent("OnKeyDown")
         DirectCast(inner, TextBoxBase).SelectedText = text
         keyEvent("OnKeyUp")
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Types letters and Enter (vbCr) into an emptied box through its own window procedure, as the
+    ''' keyboard does: each key's down, the character it makes, then its up.
+    ''' </summary>
+    Sub TypeKeys(ByVal box As Control, ByVal text As String)
+        box.Text = ""
+        box.Focus()
+        Dim wndProc = box.GetType().GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
+        For Each ch In text
+            For Each msg In {&H100, &H102, &H101}
+                Dim code = If(msg = &H102, AscW(ch), AscW(Char.ToUpper(ch)))
+                wndProc.Invoke(box, {Message.Create(box.Handle, msg, New IntPtr(code), IntPtr.Zero)})
+            Next
+        Next
         Application.DoEvents()
     End Sub
 
