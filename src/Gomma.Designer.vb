@@ -97,6 +97,7 @@ Partial Class Gomma
         '
         Me.FastColoredTextBox1.AutoScrollMinSize = New System.Drawing.Size(171, 98)
         Me.FastColoredTextBox1.BackBrush = Nothing
+        Me.FastColoredTextBox1.ContextMenuStrip = Me.ContextMenuStrip1
         Me.FastColoredTextBox1.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.FastColoredTextBox1.DisabledColor = System.Drawing.Color.FromArgb(CType(CType(100, Byte), Integer), CType(CType(180, Byte), Integer), CType(CType(180, Byte), Integer), CType(CType(180, Byte), Integer))
         Me.FastColoredTextBox1.Dock = System.Windows.Forms.DockStyle.Fill

@@ -94,7 +94,7 @@ Public Class Gomma
             TreeView1.Nodes.Add(Slash(My.Application.Info.DirectoryPath & "\Gomma Simples\"), "Gomma Simples")
 
             For Each file As String In Files
-                Dim z1 As String = My.Computer.FileSystem.GetParentPath(file)
+                Dim z1 As String = Replace(My.Computer.FileSystem.GetParentPath(file), "/", "\")
                 Dim NOME As String = My.Computer.FileSystem.GetName(file)
                 If TreeView1.Nodes.Find(Slash(z1), True).Length = 0 Then
                     TreeView1.Nodes.Find(Slash(RemoveRightarray(z1, "\")), True)(0).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
@@ -107,7 +107,7 @@ Public Class Gomma
             End With
 
             For Each file As String In Files
-                Dim z1 As String = My.Computer.FileSystem.GetParentPath(file)
+                Dim z1 As String = Replace(My.Computer.FileSystem.GetParentPath(file), "/", "\")
                 Dim NOME As String = My.Computer.FileSystem.GetName(file)
                 If TreeView1.Nodes.Find(Slash(z1), True).Length = 0 Then
                     TreeView1.Nodes.Find(Slash(RemoveRightarray(z1, "\")), True)(0).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
@@ -129,7 +129,7 @@ Public Class Gomma
             TreeView2.Nodes.Add(Slash(My.Application.Info.DirectoryPath & "\VB\"), "Visual Basic")
 
             For Each file As String In Files
-                Dim z1 As String = My.Computer.FileSystem.GetParentPath(file)
+                Dim z1 As String = Replace(My.Computer.FileSystem.GetParentPath(file), "/", "\")
                 Dim NOME As String = My.Computer.FileSystem.GetName(file)
                 If TreeView2.Nodes.Find(Slash(z1), True).Length = 0 Then
                     TreeView2.Nodes.Find(Slash(RemoveRightarray(z1, "\")), True)(0).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
@@ -142,7 +142,7 @@ Public Class Gomma
             End With
 
             For Each file As String In Files
-                Dim z1 As String = My.Computer.FileSystem.GetParentPath(file)
+                Dim z1 As String = Replace(My.Computer.FileSystem.GetParentPath(file), "/", "\")
                 Dim NOME As String = My.Computer.FileSystem.GetName(file)
                 If TreeView2.Nodes.Find(Slash(z1), True).Length = 0 Then
                     TreeView2.Nodes.Find(Slash(RemoveRightarray(z1, "\")), True)(0).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
@@ -163,7 +163,7 @@ Public Class Gomma
             TreeView3.Nodes.Add(Slash(My.Application.Info.DirectoryPath & "\cs\"), "C Sharp")
 
             For Each file As String In Files
-                Dim z1 As String = My.Computer.FileSystem.GetParentPath(file)
+                Dim z1 As String = Replace(My.Computer.FileSystem.GetParentPath(file), "/", "\")
                 Dim NOME As String = My.Computer.FileSystem.GetName(file)
                 If TreeView3.Nodes.Find(Slash(z1), True).Length = 0 Then
                     TreeView3.Nodes.Find(Slash(RemoveRightarray(z1, "\")), True)(0).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
@@ -176,7 +176,7 @@ Public Class Gomma
             End With
 
             For Each file As String In Files
-                Dim z1 As String = My.Computer.FileSystem.GetParentPath(file)
+                Dim z1 As String = Replace(My.Computer.FileSystem.GetParentPath(file), "/", "\")
                 Dim NOME As String = My.Computer.FileSystem.GetName(file)
                 If TreeView3.Nodes.Find(Slash(z1), True).Length = 0 Then
                     TreeView3.Nodes.Find(Slash(RemoveRightarray(z1, "\")), True)(0).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
@@ -191,6 +191,9 @@ Public Class Gomma
 
 
     Public Function Slash(ByVal ff As Object) As String
+        ' Node keys take "\" on every system (parent paths found on disk are turned the same way),
+        ' so a folder's key matches the key its files look up.
+        ff = Replace(ff, "/", "\")
         If Strings.Right(ff, 1) = "\" Then
             Return ff
         Else
@@ -198,10 +201,12 @@ Public Class Gomma
         End If
     End Function
 
-    Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
+    Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect, TreeView2.AfterSelect, TreeView3.AfterSelect
+        ' Each tree loads into the editor of its own tab.
+        Dim box = If(sender Is TreeView2, FastColoredTextBox2, If(sender Is TreeView3, FastColoredTextBox3, FastColoredTextBox1))
         Try
-            If My.Computer.FileSystem.FileExists(TreeView1.SelectedNode.Name) = True Then
-                FastColoredTextBox1.Text = My.Computer.FileSystem.ReadAllText(TreeView1.SelectedNode.Name, Encoding.Default)
+            If My.Computer.FileSystem.FileExists(e.Node.Name) = True Then
+                box.Text = My.Computer.FileSystem.ReadAllText(e.Node.Name, Encoding.Default)
             End If
         Catch ex As Exception
 

@@ -419,7 +419,7 @@ nexx:
                 ' Reports how far through this text the run is: index 2 of 0..4 reports 50. Only
                 ' plain lines report, and a single-line text reports nothing because the divisor
                 ' would be zero.
-                If (UBound(Sp)) > 0 Then Rubinback.ReportProgress((x / UBound(Sp)) * 100, "")
+                If (UBound(Sp)) > 0 Then Rubinback.ReportProgress((x / UBound(Sp)) * 100)
             End If
 
         Next
@@ -432,9 +432,9 @@ nexx:
     End Sub
 
     Private Sub Rubinback_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles Rubinback.ProgressChanged
-        ' An empty user state is a plain progress update for the bar. Any other state is a value
-        ' set through data, and it goes to Changed.
-        If e.UserState = "" And Not Pri Is Nothing Then
+        ' A report with no user state is a plain progress update for the bar. Any other state,
+        ' empty text too, is a value set through data, and it goes to Changed.
+        If e.UserState Is Nothing And Not Pri Is Nothing Then
             Pri.Value = e.ProgressPercentage
             Exit Sub
 
@@ -1499,7 +1499,8 @@ nexx:
         Dim strDisplay As String = ""
         Dim gg As Integer
         gg = FreeFile()
-        If filename <> "" Then
+        ' Binary mode would create a missing file, so a missing file reads as empty text instead.
+        If filename <> "" AndAlso IO.File.Exists(filename) Then
 
             FileOpen(gg, filename, OpenMode.Binary, OpenAccess.Read, OpenShare.Shared)
             ' FileGet fills only as many characters as the string already holds, so the buffer is
@@ -1508,7 +1509,8 @@ nexx:
             FileGet(gg, strDisplay)
             FileClose(gg)
         End If
-        Return strDisplay
+        ' FileGet leaves Nothing for an empty file; it is empty text too.
+        Return If(strDisplay, "")
 
     End Function
     Dim Veval As New cEval

@@ -110,6 +110,52 @@ Public Class GommaTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The saved-script trees list the folders beside the program's executable, which in a test
+    ''' run is the test runner's; choosing a file in the VB tree loads it into the VB tab.
+    ''' </summary>
+    <Fact>
+    Sub SavedScriptTreesListFoldersAndLoadTheChosenFile()
+        Dim vb = Path.Combine(Path.GetDirectoryName(Application.ExecutablePath), "VB")
+        Directory.CreateDirectory(Path.Combine(vb, "sub"))
+        File.WriteAllText(Path.Combine(vb, "sub", "hello.vb"), "Return ""hi""")
+        Try
+            Using f = NewMain()
+                Click(f.CommandLink1)
+                f.Gomma1.TabControl1.SelectedTab = f.Gomma1.TabPage2
+                Application.DoEvents()
+                Dim folder = f.Gomma1.TreeView2.Nodes(0).Nodes(0)
+                Assert.Equal("sub", folder.Text)
+                f.Gomma1.TreeView2.SelectedNode = folder.Nodes(0)
+                Assert.Equal("Return ""hi""", f.Gomma1.FastColoredTextBox2.Text)
+            End Using
+        Finally
+            Directory.Delete(vb, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub ScriptEditorMenuOpensAScriptFile()
+        Dim script = Path.Combine(TempFolder(), "s.gmm")
+        File.WriteAllText(script, Lines("SubMain:", "Data = ""opened""", "End Sub"))
+        Using f = NewMain()
+            Click(f.CommandLink1)
+            ' A right click on the script editor shows its menu. Checked first, since the text box's
+            ' own menu would open in its place and wait.
+            Dim inner = f.Gomma1.FastColoredTextBox1.Controls(0)
+            Assert.Same(f.Gomma1.ContextMenuStrip1, inner.ContextMenuStrip)
+            Dim wndProc = inner.GetType().GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
+            For Each msg In {&H204, &H205}
+                wndProc.Invoke(inner, {Message.Create(inner.Handle, msg, New IntPtr(2), New IntPtr(5 << 16 Or 5))})
+            Next
+            Application.DoEvents()
+            Assert.True(f.Gomma1.ContextMenuStrip1.Visible)
+            ClickAnsweringFileDialog(f.Gomma1.OpenFileToolStripMenuItem, script)
+            RunScript(f)
+            Assert.Equal("opened", f.WStext.Text)
+        End Using
+    End Sub
+
     <Fact>
     Sub CrlfHelperGivesALiteralTheScriptReadsBack()
         Using f = NewMain()
@@ -185,11 +231,18 @@ Public Class GommaTests
     <Fact>
     Sub FindBuilderListsFilesHoldingTheText()
         Using f = NewMain()
-            Dim dir = Build(f, f.VistaButton41, "a.txt", "b.txt")
+            Dim dir = Build(f, f.VistaButton41, "gone.txt", "empty.txt", "a.txt", "b.txt")
+            File.Delete(Path.Combine(dir, "gone.txt"))
+            File.WriteAllText(Path.Combine(dir, "empty.txt"), "")
             File.WriteAllText(Path.Combine(dir, "b.txt"), "three")
             Edit(f, "Find by", "two")
             RunScript(f)
             Assert.Equal(dir & "\a.txt" & vbCrLf, f.WStext.Text)
+            Assert.False(File.Exists(Path.Combine(dir, "gone.txt")))
+            ' With no file holding the text, the editor is left empty.
+            Edit(f, "A=""two""", "A=""none""")
+            RunScript(f)
+            Assert.Equal("", f.WStext.Text)
         End Using
     End Sub
 
