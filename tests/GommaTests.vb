@@ -144,9 +144,8 @@ Public Class GommaTests
             ' own menu would open in its place and wait.
             Dim inner = f.Gomma1.FastColoredTextBox1.Controls(0)
             Assert.Same(f.Gomma1.ContextMenuStrip1, inner.ContextMenuStrip)
-            Dim wndProc = inner.GetType().GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
             For Each msg In {&H204, &H205}
-                wndProc.Invoke(inner, {Message.Create(inner.Handle, msg, New IntPtr(2), New IntPtr(5 << 16 Or 5))})
+                Send(inner, msg, 2, 5 << 16 Or 5)
             Next
             Application.DoEvents()
             Assert.True(f.Gomma1.ContextMenuStrip1.Visible)

@@ -71,14 +71,17 @@ Module Ui
     Sub TypeKeys(ByVal box As Control, ByVal text As String)
         box.Text = ""
         box.Focus()
-        Dim wndProc = box.GetType().GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
         For Each ch In text
             For Each msg In {&H100, &H102, &H101}
-                Dim code = If(msg = &H102, AscW(ch), AscW(Char.ToUpper(ch)))
-                wndProc.Invoke(box, {Message.Create(box.Handle, msg, New IntPtr(code), IntPtr.Zero)})
+                Send(box, msg, If(msg = &H102, AscW(ch), AscW(Char.ToUpper(ch))), 0)
             Next
         Next
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>Hands a window message to the control's own window procedure, as the system does.</summary>
+    Sub Send(ByVal c As Control, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
+        c.GetType().GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {Message.Create(c.Handle, msg, New IntPtr(wParam), New IntPtr(lParam))})
     End Sub
 
     Function TempFolder() As String
