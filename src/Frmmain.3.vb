@@ -45,8 +45,10 @@ Partial Public Class Frmmain
         For Each com In SplitContainer2.Panel1.Controls
             Tcolonc.Add(com)
         Next
-        ' The tools split these lists on CRLF, which a typed Enter gives on Windows but not on Mono.
-        For Each box In {PRo2o1.TextBox13, PRo2o1.TextBox14, Ro2m1.TextBox14, GrJoin1.TextBox6, GrJoin1.TextBox7}
+        ' The tools' multi-line boxes work on CRLF lines, which a typed Enter gives on Windows but not on Mono.
+        For Each box In {PRo2o1.TextBox13, PRo2o1.TextBox14, Ro2m1.TextBox13, Ro2m1.TextBox14, GrJoin1.TextBox6, GrJoin1.TextBox7,
+                         Ro2o1.TextBox13, Ro2o1.TextBox14, Ro2oF1.TextBox13, Ro2oF1.TextBox14, Ra2a1.TextBox41, Ra2a1.TextBox42,
+                         Ro2C1.TextBox14, Ro2oL1.TextBox14, Ro2oLL1.TextBox14, Ro2ob1.TextBox14, GrSplit1.TextBox12}
             AddHandler box.KeyDown, AddressOf ListBox_KeyDown
         Next
         NaviBar2.ActiveBand = NaviBand1

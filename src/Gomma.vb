@@ -64,6 +64,10 @@ Public Class Gomma
         FastColoredTextBox1.Paste()
     End Sub
 
+    Private Sub SelectAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllToolStripMenuItem.Click
+        FastColoredTextBox1.SelectAll()
+    End Sub
+
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
         If OpenFileDialog1.FileName <> "" Then
             My.Computer.FileSystem.WriteAllText(OpenFileDialog1.FileName, FastColoredTextBox1.Text, False, Encoding.Default)

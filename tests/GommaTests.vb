@@ -135,7 +135,7 @@ Public Class GommaTests
     End Sub
 
     <Fact>
-    Sub ScriptEditorMenuOpensAScriptFile()
+    Sub ScriptEditorMenuOpensAndSelectsAScriptFile()
         Dim script = Path.Combine(TempFolder(), "s.gmm")
         File.WriteAllText(script, Lines("SubMain:", "Data = ""opened""", "End Sub"))
         Using f = NewMain()
@@ -150,6 +150,8 @@ Public Class GommaTests
             Application.DoEvents()
             Assert.True(f.Gomma1.ContextMenuStrip1.Visible)
             ClickAnsweringFileDialog(f.Gomma1.OpenFileToolStripMenuItem, script)
+            Click(f.Gomma1.SelectAllToolStripMenuItem)
+            Assert.Equal(f.Gomma1.FastColoredTextBox1.Text, f.Gomma1.FastColoredTextBox1.SelectedText)
             RunScript(f)
             Assert.Equal("opened", f.WStext.Text)
         End Using
