@@ -35,13 +35,15 @@ Partial Public Class CExtractLink
         ' Disabled so a second click can't call RunWorkerAsync while the worker is busy, which
         ' would throw.
         VistaButton2.Enabled = False
-        BackgroundWorker1.RunWorkerAsync()
+        ' The worker gets the address and the check as they are now, not the controls themselves.
+        BackgroundWorker1.RunWorkerAsync(New Object() {TextBox1.Text, CheckBox1.Checked})
         ProgressIndicator1.AutoStart = True
         AllEntered.Clear()
+        DATAS = ""
     End Sub
     Dim DATAS As String
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        ExtractAllLinks(Me, TextBox1.Text, CheckBox1.Checked, Nothing)
+        ExtractAllLinks(Me, e.Argument(0), e.Argument(1), Nothing)
 
 
     End Sub
@@ -52,9 +54,9 @@ Partial Public Class CExtractLink
     Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
 
 
-        ' Skips any link whose text already appears in DATAS. DATAS is never cleared, so this
-        ' holds across runs while the control lives.
-        If String.IsNullOrEmpty(DATAS) = False AndAlso DATAS.ToString.Contains(e.UserState) = True Then
+        ' Skips a link already written in this run: DATAS holds each one on its own line and is
+        ' emptied when a run starts.
+        If String.IsNullOrEmpty(DATAS) = False AndAlso (DATAS & Chr(13) & Chr(10)).Contains(Chr(13) & Chr(10) & e.UserState & Chr(13) & Chr(10)) = True Then
             Exit Sub
         End If
         DATAS = DATAS & Chr(13) & Chr(10) & e.UserState

@@ -9,6 +9,8 @@ Public Class Cdownloadz
     Public Event Changed(e As String)
     Dim fold As String
     Dim Alldoun As New List(Of WebClient)
+    ' Bytes per step of the bar and of the reports: 1 unless the file is too big for an Integer.
+    Dim unit As Long = 1
     Public Property DATA() As Object
         Get
             Return _data
@@ -60,10 +62,11 @@ Public Class Cdownloadz
         Next
     End Sub
     Private Sub _Downloader_FileDownloadSizeObtained(ByVal iFileSize As Long)
+        unit = iFileSize \ Integer.MaxValue + 1
         BackgroundWorker1.ReportProgress(0)
         ' The size travels as UserState with progress 0, so Value is already 0 when Maximum
         ' changes to the new file's size.
-        BackgroundWorker1.ReportProgress(0, Fix(iFileSize))
+        BackgroundWorker1.ReportProgress(0, Fix(iFileSize) \ unit)
 
     End Sub
     Function GetNameOfdownloadlink(ByRef URL As String)
@@ -72,11 +75,13 @@ Public Class Cdownloadz
         Dim name As Object = ""
         For i As Integer = 0 To response.Headers.Count - 1
             If response.Headers.Item(i).Contains("attachment") And Not response.Headers.Item(i).Equals("attachment") Then
-                name = response.Headers.Item(i).Split(""""c)(1)
+                ' A quoted name is read between the quotes, an unquoted one from "=" to the next ";".
+                name = If(response.Headers.Item(i).Contains(""""), response.Headers.Item(i).Split(""""c)(1), Split(response.Headers.Item(i), "=")(1).Split(";"c)(0).Trim)
             End If
         Next
         ' URL is passed ByRef and becomes the final address after redirects.
         URL = response.ResponseUri.AbsoluteUri
+        response.Close()
         Return name
     End Function
     Private Sub BackgroundWorker1_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
@@ -84,10 +89,10 @@ Public Class Cdownloadz
         If IsNumeric(e.UserState) Then
             ProgressBar1.Maximum = e.UserState
         End If
-        ' Value takes a byte count, not a percentage, so it must stay within the Maximum set from
+        ' Value takes a count of units, not a percentage, so it must stay within the Maximum set from
         ' the file size.
         ProgressBar1.Value = e.ProgressPercentage
-        Label3.Text = WebFileDownloader.FormatFileSize(e.ProgressPercentage) & " / " & WebFileDownloader.FormatFileSize(ProgressBar1.Maximum)
+        Label3.Text = WebFileDownloader.FormatFileSize(e.ProgressPercentage * unit) & " / " & WebFileDownloader.FormatFileSize(ProgressBar1.Maximum * unit)
 
     End Sub
     Private Sub _Downloader_AmountDownloadedChanged(ByVal sender As Object, ByVal iNewProgress As Long)
@@ -95,7 +100,7 @@ Public Class Cdownloadz
         ' it's very important NOT to try and change the UI directly from this function, 
         ' you have to first call the UI thread through the backgroundworker
 
-        BackgroundWorker1.ReportProgress(iNewProgress)
+        BackgroundWorker1.ReportProgress(iNewProgress \ unit)
 
     End Sub
 End Class

@@ -57,8 +57,9 @@ Public Class CipherDecipher
 
         ' Look at all of the letters in the from_text.
         For i As Integer = 1 To Len(from_text)
-            ' Shift the character.
-            char_num = Asc(Mid$(from_text, i, 1))
+            ' Shift the character. AscW and ChrW keep characters outside 32 to 126, letters of
+            ' any script among them, as they are.
+            char_num = AscW(Mid$(from_text, i, 1))
             If (char_num >= 32) And (char_num <= 126) Then
                 ' Shift the character.
                 char_num = char_num - 32
@@ -67,7 +68,7 @@ Public Class CipherDecipher
                 char_num = char_num + 32
 
             End If
-            to_text = to_text & Chr(char_num)
+            to_text = to_text & ChrW(char_num)
         Next i
     End Sub
     Private Sub Decipher(ByVal password As String, ByVal from_text As String, ByRef to_text As String)
@@ -82,7 +83,7 @@ Public Class CipherDecipher
 
         ' Look at all of the letters in the from_text.
         For i As Integer = 1 To Len(from_text)
-            char_num = Asc(Mid$(from_text, i, 1))
+            char_num = AscW(Mid$(from_text, i, 1))
             If (char_num >= 32) And _
                 (char_num <= 126) Then
                 ' Shift the character.
@@ -93,7 +94,7 @@ Public Class CipherDecipher
                 char_num = char_num + 32
 
             End If
-            to_text = to_text & Chr(char_num)
+            to_text = to_text & ChrW(char_num)
         Next i
     End Sub
     Private Function NumericPassword(ByVal password As String) As Long

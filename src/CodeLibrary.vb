@@ -35,6 +35,8 @@ Public Class CodeLibrary
     ''' </summary>
     Public Sub EnterGroup(ByVal GroupSelected As String)
         ToolStrip2.Visible = True
+        ' Only group names are renamed in place; LoadGroups turns this back on.
+        ListView1.LabelEdit = False
         ListView1.Items.Clear()
         CurrentGroup = GroupSelected
         Dim i As Int64 = 0
@@ -169,8 +171,9 @@ Public Class CodeLibrary
         cmd.Parameters.Add(cmd.CreateParameter).ParameterName = "zID"
         cmd.CommandText = "UPDATE Groups set [GroupName] = zGroupName where [ID]=zID"
         cmd.Parameters("zGroupName").Value = e.Label
-        ' U is set by MenuItem3_Click just before BeginEdit and still holds the group Id from that
-        ' call.
+        ' The edited item's key, "G<Id>", gives the group Id, whether the edit began from Rename or
+        ' on the label itself.
+        U = Mid(ListView1.Items(e.Item).Name, 2)
         cmd.Parameters("zID").Value = CInt(U)
         ' The connection is opened only if it is closed and is closed again after the command.
         If conax.con.State = ConnectionState.Closed Then

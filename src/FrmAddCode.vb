@@ -42,8 +42,11 @@ Public Class FrmAddCode
         If con.State = ConnectionState.Closed Then
             con.Open()
         End If
-        cmd.ExecuteNonQuery()
-        con.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            con.Close()
+        End Try
         ' Reached only if the insert succeeded, so a failed save keeps the input.
         TextBox1.Text = ""
         FastColoredTextBox1.Text = ""

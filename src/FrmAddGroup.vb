@@ -36,8 +36,11 @@ Public Class FrmAddGroup
         If Conax.con.State = ConnectionState.Closed Then
             Conax.con.Open()
         End If
-        cmd.ExecuteNonQuery()
-        Conax.con.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            Conax.con.Close()
+        End Try
 
         ' The caller must set THECORE first, or this late-bound call throws.
         THECORE.Refreshnow()

@@ -54,9 +54,11 @@ Public Class FrmCCode
         If con.State = ConnectionState.Closed Then
             con.Open()
         End If
-        cmd.ExecuteNonQuery()
-
-        con.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            con.Close()
+        End Try
         THECORE.refreshnow()
         Me.Close()
     End Sub

@@ -59,22 +59,32 @@ Public Class Searcher
         'then scan every Directory it contains in the SearchDir directory
         Dim SubDir As DirectoryInfo
         For Each SubDir In SearchDir.GetDirectories("*")
-            SearchFile(SubDir, searchFileName)
+            ' A subfolder that cannot be listed is passed over, and the search goes on.
+            Try
+                SearchFile(SubDir, searchFileName)
+            Catch ex As UnauthorizedAccessException
+            Catch ex As IOException
+            End Try
         Next SubDir
     End Sub
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Dim tempfyl As String
         For Each tempfyl In Split(Inx2, ";")
-            ' Any exception, such as a folder that cannot be listed, silently ends the current
-            ' pattern. Paths already added to e.Result stay, and the next pattern still runs.
+            ' Any other exception, such as a search folder that cannot be listed, silently ends the
+            ' current pattern. Paths already added to e.Result stay, and the next pattern still runs.
             Try
                 tempaz.Clear()
                 SearchFile(New DirectoryInfo(Inx), tempfyl)
                 For i As Long = 0 To tempaz.Count - 1
                     If Inx3 <> "" Then
-                        If System.IO.File.ReadAllText(tempaz(i), System.Text.Encoding.Default).Contains(Inx3) = True Then
-                            e.Result &= (vbNewLine & tempaz(i))
-                        End If
+                        ' A file that cannot be read is passed over, and the search goes on.
+                        Try
+                            If System.IO.File.ReadAllText(tempaz(i), System.Text.Encoding.Default).Contains(Inx3) = True Then
+                                e.Result &= (vbNewLine & tempaz(i))
+                            End If
+                        Catch ex As UnauthorizedAccessException
+                        Catch ex As IOException
+                        End Try
                     Else
                         e.Result &= (vbNewLine & tempaz(i))
                     End If

@@ -162,6 +162,12 @@ Public Class ExtraBandTests
             srv.Gate.Set()
             WaitFor(Function() x.VistaButton2.Enabled)
             Assert.Equal(String.Join(vbCrLf, "", r & "sub/", r & "sub/b.txt", r & "a.txt", r & "gone/"), File.ReadAllText(target))
+            ' A second run into a new file writes every link again, and one inside an earlier link too.
+            pages("/sub/") = "<a href=""b.txt.old"">old</a> " & pages("/sub/")
+            Dim second = Path.Combine(TempFolder(), "links.txt")
+            ClickAnsweringFileDialog(x.VistaButton2, second)
+            WaitFor(Function() x.VistaButton2.Enabled)
+            Assert.Equal(String.Join(vbCrLf, "", r & "sub/", r & "sub/b.txt.old", r & "sub/b.txt", r & "a.txt", r & "gone/"), File.ReadAllText(second))
         End Using
     End Sub
 

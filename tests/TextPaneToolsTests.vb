@@ -292,6 +292,9 @@ Public Class TextPaneToolsTests
             Dim secret = Run(f, Fruit, f.VistaButton18, f.CipherDecipher1.CommandLink1, f.CipherDecipher1.txtPassword, "pw")
             Assert.NotEqual(Fruit, secret)
             Assert.Equal(Fruit, Run(f, secret, f.VistaButton18, f.CipherDecipher1.CommandLink2))
+            ' Letters outside the ANSI code page come back too.
+            Dim greek = Run(f, "Alpha " & ChrW(937) & ChrW(956), f.VistaButton18, f.CipherDecipher1.CommandLink1)
+            Assert.Equal("Alpha " & ChrW(937) & ChrW(956), Run(f, greek, f.VistaButton18, f.CipherDecipher1.CommandLink2))
         End Using
     End Sub
 
