@@ -37,8 +37,9 @@ Partial Public Class Frmmain
     End Sub
     Private Sub Frmmain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Size and WindowState are stored separately, so the window's size and its minimized or
-        ' maximized state can both be restored.
-        My.Settings.SizeForm = Size
+        ' maximized state can both be restored; a minimized or maximized window stores the size it
+        ' has when normal.
+        My.Settings.SizeForm = If(WindowState = FormWindowState.Normal, Size, RestoreBounds.Size)
         My.Settings.ButShow = NaviBar2.VisibleLargeButtons
         My.Settings.Statex = WindowState
 

@@ -101,7 +101,7 @@ Public Class Gomma
                 Dim z1 As String = Replace(My.Computer.FileSystem.GetParentPath(file), "/", "\")
                 Dim NOME As String = My.Computer.FileSystem.GetName(file)
                 If TreeView1.Nodes.Find(Slash(z1), True).Length = 0 Then
-                    TreeView1.Nodes.Find(Slash(RemoveRightarray(z1, "\")), True)(0).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
+                    FolderNode(TreeView1, RemoveRightarray(z1, "\")).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
                 End If
                 TreeView1.Nodes.Find(Slash(z1), True)(0).Nodes.Add(file, Replace(Replace(NOME, ".txt", "", 1, -1, CompareMethod.Text), ".gmm", "", 1, -1, CompareMethod.Text))
             Next
@@ -114,7 +114,7 @@ Public Class Gomma
                 Dim z1 As String = Replace(My.Computer.FileSystem.GetParentPath(file), "/", "\")
                 Dim NOME As String = My.Computer.FileSystem.GetName(file)
                 If TreeView1.Nodes.Find(Slash(z1), True).Length = 0 Then
-                    TreeView1.Nodes.Find(Slash(RemoveRightarray(z1, "\")), True)(0).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
+                    FolderNode(TreeView1, RemoveRightarray(z1, "\")).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
                 End If
                 TreeView1.Nodes.Find(Slash(z1), True)(0).Nodes.Add(file, Replace(Replace(NOME, ".txt", "", 1, -1, CompareMethod.Text), ".gmm", "", 1, -1, CompareMethod.Text))
             Next
@@ -136,7 +136,7 @@ Public Class Gomma
                 Dim z1 As String = Replace(My.Computer.FileSystem.GetParentPath(file), "/", "\")
                 Dim NOME As String = My.Computer.FileSystem.GetName(file)
                 If TreeView2.Nodes.Find(Slash(z1), True).Length = 0 Then
-                    TreeView2.Nodes.Find(Slash(RemoveRightarray(z1, "\")), True)(0).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
+                    FolderNode(TreeView2, RemoveRightarray(z1, "\")).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
                 End If
                 TreeView2.Nodes.Find(Slash(z1), True)(0).Nodes.Add(file, Replace(Replace(NOME, ".txt", "", 1, -1, CompareMethod.Text), ".vb", "", 1, -1, CompareMethod.Text))
             Next
@@ -149,7 +149,7 @@ Public Class Gomma
                 Dim z1 As String = Replace(My.Computer.FileSystem.GetParentPath(file), "/", "\")
                 Dim NOME As String = My.Computer.FileSystem.GetName(file)
                 If TreeView2.Nodes.Find(Slash(z1), True).Length = 0 Then
-                    TreeView2.Nodes.Find(Slash(RemoveRightarray(z1, "\")), True)(0).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
+                    FolderNode(TreeView2, RemoveRightarray(z1, "\")).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
                 End If
                 TreeView2.Nodes.Find(Slash(z1), True)(0).Nodes.Add(file, Replace(Replace(NOME, ".txt", "", 1, -1, CompareMethod.Text), ".vb", "", 1, -1, CompareMethod.Text))
             Next
@@ -170,7 +170,7 @@ Public Class Gomma
                 Dim z1 As String = Replace(My.Computer.FileSystem.GetParentPath(file), "/", "\")
                 Dim NOME As String = My.Computer.FileSystem.GetName(file)
                 If TreeView3.Nodes.Find(Slash(z1), True).Length = 0 Then
-                    TreeView3.Nodes.Find(Slash(RemoveRightarray(z1, "\")), True)(0).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
+                    FolderNode(TreeView3, RemoveRightarray(z1, "\")).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
                 End If
                 TreeView3.Nodes.Find(Slash(z1), True)(0).Nodes.Add(file, Replace(Replace(NOME, ".txt", "", 1, -1, CompareMethod.Text), ".cs", "", 1, -1, CompareMethod.Text))
             Next
@@ -183,7 +183,7 @@ Public Class Gomma
                 Dim z1 As String = Replace(My.Computer.FileSystem.GetParentPath(file), "/", "\")
                 Dim NOME As String = My.Computer.FileSystem.GetName(file)
                 If TreeView3.Nodes.Find(Slash(z1), True).Length = 0 Then
-                    TreeView3.Nodes.Find(Slash(RemoveRightarray(z1, "\")), True)(0).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
+                    FolderNode(TreeView3, RemoveRightarray(z1, "\")).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
                 End If
                 TreeView3.Nodes.Find(Slash(z1), True)(0).Nodes.Add(file, Replace(Replace(NOME, ".txt", "", 1, -1, CompareMethod.Text), ".cs", "", 1, -1, CompareMethod.Text))
             Next
@@ -193,6 +193,16 @@ Public Class Gomma
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The node of folder z1, added first under its own parent's node when the folder holds no
+    ''' files itself and so has none yet.
+    ''' </summary>
+    Private Function FolderNode(ByVal tree As TreeView, ByVal z1 As String) As TreeNode
+        If tree.Nodes.Find(Slash(z1), True).Length = 0 AndAlso z1.Contains("\") Then
+            FolderNode(tree, RemoveRightarray(z1, "\")).Nodes.Add(Slash(z1), Split(z1, "\")(UBound(Split(z1, "\"))))
+        End If
+        Return tree.Nodes.Find(Slash(z1), True)(0)
+    End Function
 
     Public Function Slash(ByVal ff As Object) As String
         ' Node keys take "\" on every system (parent paths found on disk are turned the same way),

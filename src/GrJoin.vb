@@ -18,6 +18,8 @@ Public Class GrJoin
     End Property
 
     Private Sub VistaButton1_Click(sender As System.Object, e As System.EventArgs) Handles VistaButton1.Click
+        ' A click while a join is still running is ignored; the running join hands back its result.
+        If BackgroundWorker1.IsBusy Then Exit Sub
         ' DoWork reads these slots by index: left lines, right lines, separator, skip flag.
         Dim ArrA(3) As Array
 

@@ -16,7 +16,8 @@ Public Class ItemAdder
     End Property
 
     Private Sub VistaButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VistaButton1.Click
-        ListBox1.Items.Add(InputBox(""))
+        Dim s As String = InputBox("")
+        If s <> "" Then ListBox1.Items.Add(s)
     End Sub
 
     Private Sub VistaButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VistaButton2.Click
@@ -24,7 +25,8 @@ Public Class ItemAdder
             MsgBox("Select an item")
         Else
             ' Inserts before the first selected item.
-            ListBox1.Items.Insert(ListBox1.SelectedIndex, InputBox(""))
+            Dim s As String = InputBox("")
+            If s <> "" Then ListBox1.Items.Insert(ListBox1.SelectedIndex, s)
         End If
     End Sub
 
@@ -32,7 +34,7 @@ Public Class ItemAdder
         ' Removes from the end, because each removal shrinks SelectedItems and shifts later
         ' indices.
         For i = ListBox1.SelectedItems.Count - 1 To 0 Step -1
-            ListBox1.Items.Remove(ListBox1.SelectedItems(i))
+            ListBox1.Items.RemoveAt(ListBox1.SelectedIndices(i))
         Next
     End Sub
 

@@ -41,7 +41,7 @@ Public Class ItemsDeleter
         ' Walk the selection backwards, since each removal shrinks SelectedItems and would shift
         ' later indexes.
         For i = (ListBox1.SelectedItems.Count - 1) To 0 Step -1
-            ListBox1.Items.Remove(ListBox1.SelectedItems(i))
+            ListBox1.Items.RemoveAt(ListBox1.SelectedIndices(i))
         Next
     End Sub
 

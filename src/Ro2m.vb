@@ -35,9 +35,10 @@ Public Class Ro2m
                     incr = InStr(incr, DATA, TextBox13.Text)
                     If incr = 0 Then Exit Sub
                     ' Replace drops the text before its start position, so the prefix is added
-                    ' back. Changed is raised once per match.
+                    ' back. Changed is raised once per match. The next search starts after the
+                    ' inserted line, so a line holding the search text is not replaced again.
                     DATA = Mid(DATA, 1, (incr - 1)) & Replace(DATA, TextBox13.Text, tmp3(incr_r), incr, 1, CompareMethod.Text)
-                    incr += 1
+                    incr += Len(tmp3(incr_r))
                     incr_r += 1
                 Next
             End If

@@ -104,7 +104,7 @@ Partial Class Ro2oF
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.MbPanel1)
-        Me.Name = "Ro2o"
+        Me.Name = "Ro2oF"
         Me.Size = New System.Drawing.Size(408, 150)
         Me.MbPanel1.ResumeLayout(False)
         Me.MbPanel1.PerformLayout()

@@ -14,7 +14,9 @@ Public Class Ro2off
     End Property   
 
     Private Sub VistaButton2_Click(sender As Object, e As EventArgs) Handles VistaButton2.Click
-        BackgroundWorker1.RunWorkerAsync()
+        If BackgroundWorker1.IsBusy Then Exit Sub
+        ' The texts go to the worker as its argument, since DoWork runs off the UI thread.
+        BackgroundWorker1.RunWorkerAsync({TextBox13.Text, TextBox14.Text})
     End Sub
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         ' One path per line. Blank or missing paths are skipped by File.Exists but still counted
@@ -26,7 +28,7 @@ Public Class Ro2off
             If File.Exists(fileName) Then
                 ' Encoding.Default is used for both read and write, so files keep the system code
                 ' page.
-                File.WriteAllText(fileName, Replace(File.ReadAllText(fileName, System.Text.Encoding.Default), TextBox13.Text, TextBox14.Text), System.Text.Encoding.Default)
+                File.WriteAllText(fileName, Replace(File.ReadAllText(fileName, System.Text.Encoding.Default), e.Argument(0), e.Argument(1)), System.Text.Encoding.Default)
             End If
             If UBound(d) > 0 Then
                 ' Five paths give UBound 4, so 0, 25, 50, 75, 100. A single path would divide by

@@ -272,9 +272,11 @@ Module basTextEditor
         If relativePath = "./" Then
             relativePath = "/"
         End If
-        ' A path starting with "/" is taken from the site root, keeping the scheme and host with
-        ' any port.
-        If relativePath.StartsWith("/") Then
+        ' A path starting with "//" names another host and keeps only the scheme; one starting
+        ' with "/" is taken from the site root, keeping the scheme and host with any port.
+        If relativePath.StartsWith("//") Then
+            Return temp.Scheme + ":" + relativePath
+        ElseIf relativePath.StartsWith("/") Then
             Return temp.Scheme + Uri.SchemeDelimiter + temp.Authority + relativePath
         Else
             Dim path As String = temp.AbsolutePath
@@ -1007,9 +1009,9 @@ Module basTextEditor
         Dim outStr As String = ""
         xbyte = System.Text.Encoding.Default.GetBytes(StrName)
         For i = 0 To xbyte.GetUpperBound(0)
-            ' The width is the length baseN2dec gives for 255, so every byte is padded to the
-            ' width of the largest byte value.
-            outStr = outStr & Forzero(ConverNumber.baseN2dec(xbyte(i), 2), StrDup(Len(ConverNumber.baseN2dec(255, 2)), "0")) & " "
+            ' The width is the length of 255 in binary, so every byte is padded to eight digits:
+            ' "A" gives "01000001 ".
+            outStr = outStr & Forzero(ConverNumber.dec2baseN(xbyte(i), 2), StrDup(Len(ConverNumber.dec2baseN(255, 2)), "0")) & " "
         Next
         Return outStr
     End Function
@@ -1085,7 +1087,8 @@ Module basTextEditor
     End Function
     ''' <summary>
     ''' Like joinlbyl, but a pair where either line is empty gives an empty line, so line positions
-    ''' stay aligned.
+    ''' stay aligned. Past the end of the shorter text, the line is written with the side that
+    ''' exists.
     ''' </summary>
     Function JoinWithoutFreelbyl(ByVal Text1 As String, ByVal Text2 As String, ByVal Charr As String)
         Try
@@ -1094,7 +1097,7 @@ Module basTextEditor
             Dim TextE() As String = Split(Text2, vbNewLine)
             If UBound(TextB) > UBound(TextE) Then
                 For i As Long = 0 To UBound(TextB)
-                    If TextB(i) = "" Or TextE(i) = "" Then
+                    If (i <= UBound(TextB) AndAlso TextB(i) = "") Or (i <= UBound(TextE) AndAlso TextE(i) = "") Then
                     Else
                         If Val(i) <= UBound(TextB) Then
                             MainString &= TextB(i)
@@ -1108,7 +1111,7 @@ Module basTextEditor
                 Next
             Else
                 For i As Long = 0 To UBound(TextE)
-                    If TextB(i) = "" Or TextE(i) = "" Then
+                    If (i <= UBound(TextB) AndAlso TextB(i) = "") Or (i <= UBound(TextE) AndAlso TextE(i) = "") Then
                     Else
                         If Val(i) <= UBound(TextB) Then
                             MainString &= TextB(i)
@@ -1262,21 +1265,25 @@ NextLine2:
         Dim ds1() As String = Split(Urii, "/")
 
         Dim ds As String = ds1(0)
-        If ds.StartsWith("http") Then
-
+        ' Only "http://" is removed above, so a secure URL's first part is "https:" and its host
+        ' follows the empty part between the two slashes.
+        If ds.EndsWith(":") Then
+            ds = ds & "//" & ds1(2)
         Else
             ds = "http://" & ds
         End If
         Return ds
     End Function
     ''' <summary>
-    ''' C# form of ProcessCommand. Its prologue reads c:\TestMu through a StreamReader.
+    ''' C# form of ProcessCommand. Its prologue reads TestMu in the temp folder through a
+    ''' StreamReader.
     ''' </summary>
     Function ProcessCommandc(ByVal Text As String, ByVal command As String)
         Dim cs1 = New VBCodeProvider()
-        My.Computer.FileSystem.WriteAllText("c:\TestMu", Text, False)
+        Dim mu As String = IO.Path.Combine(IO.Path.GetTempPath(), "TestMu")
+        My.Computer.FileSystem.WriteAllText(mu, Text, False)
         command = "string mainText = null;" & vbNewLine & _
-                          "using (StreamReader sr = new StreamReader(" & Chr(34) & "c:\\TestMu" & Chr(34) & "))" & vbNewLine & _
+                          "using (StreamReader sr = new StreamReader(" & Chr(34) & mu.Replace("\", "\\") & Chr(34) & "))" & vbNewLine & _
                           "{" & vbNewLine & _
                           "mainText=(sr.ReadToEnd());" & vbNewLine & _
                           "}" & vbNewLine & _
@@ -1291,19 +1298,20 @@ NextLine2:
         End If
     End Function
     ''' <summary>
-    ''' Writes Text to the fixed file c:\TestMu, overwriting it, and puts a prologue in front of the
+    ''' Writes Text to TestMu in the temp folder, overwriting it, and puts a prologue in front of the
     ''' user code that declares mainText and fills it from that file. The script's string result is
     ''' returned. A compile failure shows a message and returns "", and a script that itself returns
     ''' "ERROR" is treated the same way.
     ''' </summary>
     Function ProcessCommand(ByVal Text As String, ByVal command As String)
         Dim cs = New VBCodeProvider()
-        My.Computer.FileSystem.WriteAllText("c:\TestMu", Text, False)
+        Dim mu As String = IO.Path.Combine(IO.Path.GetTempPath(), "TestMu")
+        My.Computer.FileSystem.WriteAllText(mu, Text, False)
         command = "Dim mainText as string" & vbNewLine & _
                           "mainText = " & Chr(34) & Chr(34) & vbNewLine & _
                            "Dim aSx As String" & vbNewLine & _
                         "Dim aF As Integer = FreeFile()" & vbNewLine & _
-                        "FileOpen(aF, " & Chr(34) & "c:\TestMu" & Chr(34) & ", OpenMode.Binary, OpenAccess.Read, OpenShare.Shared)" & vbNewLine & _
+                        "FileOpen(aF, " & Chr(34) & mu & Chr(34) & ", OpenMode.Binary, OpenAccess.Read, OpenShare.Shared)" & vbNewLine & _
                         "aSx = Space(LOF(1))" & vbNewLine & _
                         "FileGet(aF, aSx)" & vbNewLine & _
                         "FileClose(aF)" & vbNewLine & _
@@ -1598,7 +1606,13 @@ NextLine2:
         Next
         For Each foundDirectory As IO.DirectoryInfo In _
                 New IO.DirectoryInfo(SearchDir).GetDirectories("*")
-            Dim found As String = SearchFile(foundDirectory.FullName, searchFileName)
+            ' A subfolder that cannot be listed is skipped, and the search goes on.
+            Dim found As String = ""
+            Try
+                found = SearchFile(foundDirectory.FullName, searchFileName)
+            Catch ex As Exception
+
+            End Try
             ' A subfolder's result is already CRLF-joined and is added as one entry, and the final
             ' join gives the same line format.
             If found <> "" Then out.Add(found)
@@ -1683,7 +1697,6 @@ NextLine2:
     ''' the order of the calls matters.
     ''' </summary>
     Function ConvertNetChar(ByVal Text As String) As String
-        Text = Replace(Text, "%25", "%")
         ' Plus becomes a space before "%2B" is decoded further down, so an encoded plus sign ends
         ' as "+" and not as a space.
         Text = Replace(Text, "+", " ")
@@ -1810,6 +1823,8 @@ NextLine2:
         Text = Replace(Text, "%C9", "ة")
 
         Text = Replace(Text, "%C7", "ا")
+        ' "%25" comes last, so an escaped percent sign is not read again as part of an escape.
+        Text = Replace(Text, "%25", "%")
 
         Return Text
     End Function

@@ -30,6 +30,8 @@ Public Class byLine
                 ' filled in order, one per rule.
                 Dim satok() As String = Split(fmt, "%R{")
                 For i As Long = LBound(satok) To UBound(satok) - 1
+                    ' A rule lacking its two "&&" separators stays in the format as plain text.
+                    If UBound(Split(satok(i + 1), "&&")) < 2 Then Continue For
                     ob(c).R1 = Split(satok(i + 1), "&&")(0)
                     ob(c).R2 = Split(satok(i + 1), "&&")(1)
                     ob(c).R3 = Split(Split(satok(i + 1), "&&")(2), "}")(0)

@@ -15,8 +15,9 @@ Public Class byletter
             MsgBox("There is no data")
             Exit Sub
         End If
-        ' Only text that Val reads back unchanged is accepted, so "01" or " 1" are refused.
-        If CStr(Val(TextBox4.Text)) <> TextBox4.Text Then
+        ' Only text that Val reads back unchanged is accepted, so "01" or " 1" are refused, and
+        ' a chunk size below 1, which would never move the loop on.
+        If CStr(Val(TextBox4.Text)) <> TextBox4.Text OrElse Val(TextBox4.Text) < 1 Then
             MsgBox("Cann't be continuous")
             Exit Sub
         End If
@@ -33,7 +34,12 @@ Public Class byletter
             ' position picks that chunk of the line. With "ARC" to "CRA" and step 1, "xyz" becomes
             ' "zyx".
             For i As Long = 1 To Len(TextBox1.Text) Step Val(TextBox4.Text)
-                lcu &= Mid(alines(L), InStr(1, TextBox1.Text, Mid(TextBox2.Text, i, TextBox4.Text), CompareMethod.Text), TextBox4.Text)
+                Dim at As Integer = InStr(1, TextBox1.Text, Mid(TextBox2.Text, i, TextBox4.Text), CompareMethod.Text)
+                If at = 0 Then
+                    MsgBox("Not found in the old format")
+                    Exit Sub
+                End If
+                lcu &= Mid(alines(L), at, TextBox4.Text)
             Next
             alines(L) = lcu
         Next

@@ -57,9 +57,10 @@ Public Class bysplit
                 Dim tt = Split(m1(i), TextBox2.Text)
                 For j = 0 To UBound(m2)
 
-                    ' Delimiters stay; a bad or out-of-range number reaches the Catch before DATA
-                    ' is set, leaving the text unchanged.
-                    tt(m2(j) - 1) = ""
+                    ' Delimiters stay, and a line without that column is left as it is; a bad
+                    ' number or one below 1 reaches the Catch before DATA is set, leaving the text
+                    ' unchanged.
+                    If m2(j) - 1 <= UBound(tt) Then tt(m2(j) - 1) = ""
 
                 Next
                 m1(i) = Join(tt, TextBox2.Text)

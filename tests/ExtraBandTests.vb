@@ -130,12 +130,12 @@ Public Class ExtraBandTests
         Using srv As New Server(pages), f = NewMain()
             Dim r = srv.Root
             pages("/dir/page.html") = "<html><head><link rel=""stylesheet"" href=""s.css""><script src=""" & r & "js/j.js""></script></head><body>" &
-                "<a href=""a.txt"">A</a> <a class='x' href='/top.html'>Top</a> <a href=""../up/b.txt"">B</a> <a href=""a.txt"">again</a><img src=""i.png""></body></html>"
+                "<a href=""a.txt"">A</a> <a class='x' href='/top.html'>Top</a> <a href=""../up/b.txt"">B</a> <a href=""" & r.Substring(5) & "o.txt"">O</a> <a href=""a.txt"">again</a><img src=""i.png""></body></html>"
             Click(f.VistaButton34)
             Type(f.WStext, "links:")
             f.CExtractLink1.TextBox1.Text = r & "dir/page.html"
             Click(f.CExtractLink1.VistaButton1)
-            Dim listed = String.Join(vbCrLf, "links:", r & "dir/a.txt", r & "top.html", r & "up/b.txt", r & "dir/i.png", r & "js/j.js", r & "dir/s.css")
+            Dim listed = String.Join(vbCrLf, "links:", r & "dir/a.txt", r & "top.html", r & "up/b.txt", r & "o.txt", r & "dir/i.png", r & "js/j.js", r & "dir/s.css")
             Assert.Equal(listed, f.WStext.Text)
             ' A page that cannot be had adds nothing.
             f.CExtractLink1.TextBox1.Text = r & "gone.html"

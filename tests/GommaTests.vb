@@ -61,6 +61,15 @@ Public Class GommaTests
         End Using
     End Sub
 
+    <Fact>
+    Sub BinaryAndJoinBuiltInsGiveBitsAndLinesPastTheShorterText()
+        Using f = NewMain()
+            Click(f.CommandLink1)
+            RunScript(f, Lines("SubMain:", "Data = asciitoBIN(""A"") & JoinWithoutFreelbyl(""a\nb"", ""1"", ""-"")", "End Sub"))
+            Assert.Equal("01000001 a-1" & vbCrLf & "b-", f.WStext.Text)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A false if: with a true nested if: inside, an elseif: whose condition holds a colon, and the
     ''' line right after fi.
@@ -119,13 +128,17 @@ Public Class GommaTests
         Dim vb = Path.Combine(Path.GetDirectoryName(Application.ExecutablePath), "VB")
         Directory.CreateDirectory(Path.Combine(vb, "sub"))
         File.WriteAllText(Path.Combine(vb, "sub", "hello.vb"), "Return ""hi""")
+        ' A folder that holds only a folder.
+        Directory.CreateDirectory(Path.Combine(vb, "deep", "er"))
+        File.WriteAllText(Path.Combine(vb, "deep", "er", "x.vb"), "")
         Try
             Using f = NewMain()
                 Click(f.CommandLink1)
                 f.Gomma1.TabControl1.SelectedTab = f.Gomma1.TabPage2
                 Application.DoEvents()
-                Dim folder = f.Gomma1.TreeView2.Nodes(0).Nodes(0)
-                Assert.Equal("sub", folder.Text)
+                Dim folders = f.Gomma1.TreeView2.Nodes(0).Nodes.Cast(Of TreeNode)()
+                Assert.Equal("x", folders.Single(Function(n) n.Text = "deep").Nodes(0).Nodes(0).Text)
+                Dim folder = folders.Single(Function(n) n.Text = "sub")
                 f.Gomma1.TreeView2.SelectedNode = folder.Nodes(0)
                 Assert.Equal("Return ""hi""", f.Gomma1.FastColoredTextBox2.Text)
             End Using

@@ -180,6 +180,8 @@ Public Class TextPaneToolsTests
     Sub ReplaceWithMoreUsesTheLinesInTurn()
         Using f = NewMain()
             Assert.Equal(L("aPb", "QcP"), Run(f, L("aXb", "XcX"), f.VistaButton1, f.Ro2m1.VistaButton2, f.Ro2m1.TextBox13, "X", f.Ro2m1.TextBox14, L("P", "Q")))
+            ' A line holding the searched text is not searched again.
+            Assert.Equal("<X>a<X>", Run(f, "XaX", f.VistaButton1, f.Ro2m1.VistaButton2, f.Ro2m1.TextBox13, "X", f.Ro2m1.TextBox14, "<X>"))
         End Using
     End Sub
 
@@ -217,6 +219,11 @@ Public Class TextPaneToolsTests
     Sub LinesLettersDeletesListedCountsInTurn()
         Using f = NewMain()
             Assert.Equal(L("bcd", "cd", "bcd"), Run(f, L("abcd", "abcd", "abcd"), f.VistaButton32, f.ItemsDeleter1.VistaButton6, f.ItemsDeleter1.ListBox1, New Object() {1, 2}))
+            ' Remove takes the selected number, not an earlier one of the same value.
+            f.ItemsDeleter1.ListBox1.Items.Add(1)
+            f.ItemsDeleter1.ListBox1.SelectedIndex = 2
+            Click(f.ItemsDeleter1.VistaButton4)
+            Assert.Equal(L("bcd", "cd", "bcd"), Run(f, L("abcd", "abcd", "abcd"), f.VistaButton32, f.ItemsDeleter1.VistaButton6))
         End Using
     End Sub
 
@@ -234,6 +241,8 @@ Public Class TextPaneToolsTests
     Sub ByLineFillsAPatternPerLine()
         Using f = NewMain()
             Assert.Equal(L("<a>", "a", "<b>", "b"), Run(f, L("a", "b"), f.VistaButton10, f.ByLine1.VistaButton10, f.ByLine1.TextBox24, "<[line]>\n[line]"))
+            ' With Replace, a rule lacking its "&&" separators stays as text beside a whole one.
+            Assert.Equal("Ab-%R{ab}", Run(f, "ab", f.VistaButton10, f.ByLine1.VistaButton10, f.ByLine1.CheckBox6, True, f.ByLine1.TextBox24, "%R{[line]&&a&&A}-%R{[line]}"))
         End Using
     End Sub
 
