@@ -138,7 +138,7 @@ Module ConverNumber
                 i = i + 1
             Loop
             Roman2Dec = propyno
-            Exit Function
+            If propyno <> 0 Then Exit Function
         Catch ex As Exception
             MsgBox("An unknown error occured: " & vbNewLine & ex.Message)
 
@@ -148,8 +148,8 @@ Module ConverNumber
         Try
 
 
-            ' This block runs only after the block above has thrown. It writes a decimal value as
-            ' Roman numerals.
+            ' This block runs when the block above has read no Roman numeral or has thrown. It
+            ' writes a decimal value as Roman numerals.
             If propertext = "" Then Exit Function
             Dim convNo As String = ""
             Jcount = 0
@@ -211,7 +211,7 @@ Module ConverNumber
         Decimal_value = ""
         ' Reversing puts the least significant digit first, so position i carries inBase^i.
         ' Letters count from A = 10. Example: "1F" in base 16 is 15*1 + 1*16 = 31.
-        Value_in_Word = StrReverse(UCase(value))
+        Value_in_Word = StrReverse(UCase(Trim(value)))
         For i As Integer = 0 To Len(Value_in_Word) - 1
             ch = Mid(Value_in_Word, i + 1, 1)
             If Not IsNumeric(ch) Then
@@ -242,6 +242,8 @@ Module ConverNumber
         Dim Number As Object
         baseNumber = outBase
         Number = value
+        ' A negative value is written as a minus sign and its magnitude.
+        If Number < 0 Then Return "-" & dec2baseN(-Number, outBase)
 
         ' The loop body runs at least once, so 0 yields "0".
         Do
@@ -265,9 +267,9 @@ Module ConverNumber
             ' Lines are split on CR LF only.
             Dim array() As String = Split(TextA, vbNewLine)
             For i As Long = LBound(array) To UBound(array)
-                ' Only lines IsNumeric accepts are converted. Other lines come back as they were,
+                ' Only lines of hex digits are converted. Other lines come back as they were,
                 ' and so does the whole text after any exception.
-                If IsNumeric(Trim(array(i))) Then
+                If System.Text.RegularExpressions.Regex.IsMatch(Trim(array(i)), "^[0-9A-Fa-f]+$") Then
                     array(i) = baseN2dec(array(i), 16)
                 End If
             Next
@@ -447,7 +449,7 @@ Module ConverNumber
         'Ensure string does not contain any invalid digits
         If Not System.Text.RegularExpressions.Regex.IsMatch( _
                       s, _
-                      "^[" & "0123456789ABCDEFGHIJKLMNOPQRSTUVWXYZ".Substring(0, FromBase) & "]$*") Then Return ""
+                      "^[" & "0123456789ABCDEFGHIJKLMNOPQRSTUVWXYZ".Substring(0, FromBase) & "]*$") Then Return ""
 
         Dim Count As Integer
         'The length of s will be the upper bound of the array s
@@ -605,7 +607,7 @@ Module ConverNumber
             HEX2BIN_lbyl = ""
             Dim array() As String = Split(TextA, vbNewLine)
             For i As Long = LBound(array) To UBound(array)
-                If IsNumeric(Trim(array(i))) Then
+                If System.Text.RegularExpressions.Regex.IsMatch(Trim(array(i)), "^[0-9A-Fa-f]+$") Then
 
                     array(i) = dec2baseN(baseN2dec(array(i), 16), 2)
 
@@ -626,7 +628,7 @@ Module ConverNumber
             HEX2OCT_lbyl = ""
             Dim array() As String = Split(TextA, vbNewLine)
             For i As Long = LBound(array) To UBound(array)
-                If IsNumeric(Trim(array(i))) Then
+                If System.Text.RegularExpressions.Regex.IsMatch(Trim(array(i)), "^[0-9A-Fa-f]+$") Then
 
                     array(i) = dec2baseN(baseN2dec(array(i), 16), 8)
 

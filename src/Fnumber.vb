@@ -16,7 +16,7 @@ Public Class Fnumber
         Try
             If IsNumeric(Trim(TextBox25.Text)) Then
                 ' With the defaults, 1000 and "#,##0" give "1,000".
-                TextBox27.Text = Format(Val(TextBox25.Text), TextBox26.Text)
+                TextBox27.Text = Format(CDbl(TextBox25.Text), TextBox26.Text)
             End If
         Catch ex As Exception
 
@@ -29,7 +29,7 @@ Public Class Fnumber
         Dim i As Int64
         For i = 0 To UBound(f)
             If IsNumeric(Trim(f(i))) Then
-                f(i) = Format(Val(f(i)), TextBox26.Text)
+                f(i) = Format(CDbl(f(i)), TextBox26.Text)
             End If
         Next
 

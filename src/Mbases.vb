@@ -35,15 +35,15 @@ Public Class mbases
 
     End Function
     ''' <summary>
-    ''' Returns the number of whole-part digits, floor(log of value in Base) + 1, or 1 for zero.
-    ''' With PadTo above 1 the count is raised to the next multiple. For example, 5 in base 2 needs
-    ''' 3 digits and pads to 4.
+    ''' Returns the number of whole-part digits, floor(log of value in Base) + 1, 0 for a value
+    ''' below 1, or 1 for zero. With PadTo above 1 the count is raised to the next multiple. For
+    ''' example, 5 in base 2 needs 3 digits and pads to 4.
     ''' </summary>
     Private Shared Function GetNumDec(dblTemp As Double, PadTo As Long _
                                       , Base As Bases) As Long
         Dim dblU As Double, lngNumDec As Long
 
-        If (dblTemp = 0) Then lngNumDec = 1 Else lngNumDec = Floor(Math.Log(dblTemp) / Math.Log(Base)) + 1
+        If (dblTemp = 0) Then lngNumDec = 1 Else lngNumDec = Math.Max(Floor(Math.Log(dblTemp) / Math.Log(Base)) + 1, 0)
         If PadTo > 1 Then
             dblU = lngNumDec / PadTo
             If dblU > Floor(dblU) Then dblU = 1 + Floor(dblU) - dblU: dblU = dblU * PadTo: lngNumDec = lngNumDec + dblU

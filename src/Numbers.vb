@@ -31,6 +31,7 @@ Public Class Numbers
             aa = Val(txtfrom.Text)
             bb = Val(txtto.Text)
             Dim st As Long = Val(txtStep.Text) 'step
+            If st = 0 Then MsgBox("The step can't be zero") : Exit Sub
             ' Val reads up to the first non-numeric character, and fractional values are rounded
             ' when stored in Long. With a positive step and From above To, nothing is added.
             For f1 As Long = aa To bb Step st
@@ -47,11 +48,12 @@ Public Class Numbers
                 t = 0
             End If
             Dim hf, ht As Long
-            hf = ConverNumber.baseN2dec(txtfrom.Text, 16)
-            ht = ConverNumber.baseN2dec(txtto.Text, 16)
+            hf = Val(ConverNumber.baseN2dec(txtfrom.Text, 16))
+            ht = Val(ConverNumber.baseN2dec(txtto.Text, 16))
             ' The step is read in the same base as the bounds, so a hex step of "10" advances by
             ' 16.
-            Dim hst As Long = ConverNumber.baseN2dec(txtStep.Text, 16)
+            Dim hst As Long = Val(ConverNumber.baseN2dec(txtStep.Text, 16))
+            If hst = 0 Then MsgBox("The step can't be zero") : Exit Sub
             For h As Long = hf To ht Step hst
                 ds = ds & fillbyzero(ConverNumber.dec2baseN(h, 16), t) & txtStrbet.Text
             Next
@@ -63,11 +65,12 @@ Public Class Numbers
                 t = 0
             End If
             Dim hf, ht As Long
-            hf = ConverNumber.baseN2dec(txtfrom.Text, TxtCustom.Text)
-            ht = ConverNumber.baseN2dec(txtto.Text, TxtCustom.Text)
+            hf = Val(ConverNumber.baseN2dec(txtfrom.Text, TxtCustom.Text))
+            ht = Val(ConverNumber.baseN2dec(txtto.Text, TxtCustom.Text))
             ' The base comes from the TxtCustom text, and the bounds and step are all read in that
             ' base.
-            Dim hst As Long = ConverNumber.baseN2dec(txtStep.Text, TxtCustom.Text)
+            Dim hst As Long = Val(ConverNumber.baseN2dec(txtStep.Text, TxtCustom.Text))
+            If hst = 0 Then MsgBox("The step can't be zero") : Exit Sub
             For h As Long = hf To ht Step hst
                 ds = ds & fillbyzero(ConverNumber.dec2baseN(h, TxtCustom.Text), t) & txtStrbet.Text
             Next
@@ -79,34 +82,38 @@ Public Class Numbers
                 t = 0
             End If
             Dim hf, ht As Long
-            hf = ConverNumber.baseN2dec(txtfrom.Text, 8)
-            ht = ConverNumber.baseN2dec(txtto.Text, 8)
-            Dim hst As Long = ConverNumber.baseN2dec(txtStep.Text, 8)
+            hf = Val(ConverNumber.baseN2dec(txtfrom.Text, 8))
+            ht = Val(ConverNumber.baseN2dec(txtto.Text, 8))
+            Dim hst As Long = Val(ConverNumber.baseN2dec(txtStep.Text, 8))
+            If hst = 0 Then MsgBox("The step can't be zero") : Exit Sub
             For h As Long = hf To ht Step hst
                 ds = ds & fillbyzero(ConverNumber.dec2baseN(h, 8), t) & txtStrbet.Text
             Next
         End If
         If RadioABC.Checked = True Then
             Dim hf, ht As Long
+            If txtfrom.Text = "" Or txtto.Text = "" Then MsgBox("there is no data") : Exit Sub
             ' Only the first character of each box is used, as its character code.
             hf = Asc(txtfrom.Text)
             ht = Asc(txtto.Text)
             ' Unlike the other modes, the step here is a plain decimal count of character codes.
-            Dim hst As Long = txtStep.Text
+            Dim hst As Long = Val(txtStep.Text)
+            If hst = 0 Then MsgBox("The step can't be zero") : Exit Sub
             For h As Long = hf To ht Step hst
                 ds = ds & Chr(h) & txtStrbet.Text
             Next
         End If
         If RadioBin.Checked = True Then
-            If txtfrom.Text <> Str(ConverNumber.dec2baseN(ConverNumber.baseN2dec(txtfrom.Text, 2), 2)) Then
+            If txtfrom.Text <> ConverNumber.dec2baseN(ConverNumber.baseN2dec(txtfrom.Text, 2), 2) Then
                 t = Len(txtfrom.Text)
             Else
                 t = 0
             End If
             Dim hf, ht As Long
-            hf = ConverNumber.baseN2dec(txtfrom.Text, 2)
-            ht = ConverNumber.baseN2dec(txtto.Text, 2)
-            Dim hst As Long = ConverNumber.baseN2dec(txtStep.Text, 2)
+            hf = Val(ConverNumber.baseN2dec(txtfrom.Text, 2))
+            ht = Val(ConverNumber.baseN2dec(txtto.Text, 2))
+            Dim hst As Long = Val(ConverNumber.baseN2dec(txtStep.Text, 2))
+            If hst = 0 Then MsgBox("The step can't be zero") : Exit Sub
             For h As Long = hf To ht Step hst
                 ds = ds & fillbyzero(ConverNumber.dec2baseN(h, 2), t) & txtStrbet.Text
             Next
@@ -118,6 +125,7 @@ Public Class Numbers
                 hf = mbases.ConvertBase(txtfrom.Text, mbases.Bases.ebSexagesimal, mbases.Bases.ebDecimal, -1, 1.0E-27, 0)
                 ht = mbases.ConvertBase(txtto.Text, mbases.Bases.ebSexagesimal, mbases.Bases.ebDecimal, -1, 1.0E-27, 0)
                 Dim hst As Long = mbases.ConvertBase(txtStep.Text, mbases.Bases.ebSexagesimal, mbases.Bases.ebDecimal, -1, 1.0E-27, 0)
+                If hst = 0 Then MsgBox("The step can't be zero") : Exit Sub
                 For h As Long = hf To ht Step hst
                     ' Each value is padded with fillbysex to the length of the From text.
                     ds = ds & basTextEditor.fillbysex(mbases.ConvertBase(h, mbases.Bases.ebDecimal, mbases.Bases.ebSexagesimal, -1, 1.0E-27, 0), txtfrom.Text.Length) & txtStrbet.Text

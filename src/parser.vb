@@ -234,7 +234,7 @@ L0:
         If System.Math.Abs(value) <> 1 Then
             ASec = 1.5707963267949 - System.Math.Atan(1 / value / System.Math.Sqrt(1 - 1 / (value * value)))
         Else
-            ASec = 3.14159265358979 * System.Math.Sign(value)
+            ASec = 1.5707963267949 - 1.5707963267949 * System.Math.Sign(value)
         End If
     End Function
 
@@ -904,6 +904,8 @@ L0:
         ' All typed spaces are dropped, so only the padding added below separates tokens.
         Text = Replace(Text, " ", "")
         Text = LCase(Text)
+        ' "floor" holds "or", so its shielded form is put back.
+        Text = Replace(Text, "flo" & Chr(5), "floor")
         Text = Replace(Text, "=", " = ")
         Text = Replace(Text, "+", " + ")
         Text = Replace(Text, "-", " - ")
@@ -923,9 +925,10 @@ L0:
         Text = Replace(Text, " =  > ", " >= ")
         Text = Replace(Text, " <  < ", " << ")
         Text = Replace(Text, " >  > ", " >> ")
-        Text = Replace(Text, "x", " x ")
+        ' An x or e inside a word, as in exp or degrees, stays part of that name.
+        Text = System.Text.RegularExpressions.Regex.Replace(Text, "(?<![a-z])x(?![a-z])", " x ")
         Text = Replace(Text, "y", " y ")
-        Text = Replace(Text, "e", " e ")
+        Text = System.Text.RegularExpressions.Regex.Replace(Text, "(?<![a-z])e(?![a-z])", " e ")
         Text = Replace(Text, "(", " ( ")
         Text = Replace(Text, ")", " )")
         Text = Replace(Text, "cpi", " 3.14159265358979 ")
@@ -1010,7 +1013,7 @@ L0:
         If Not GetOccurrences(Text, "(") = GetOccurrences(Text, ")") Then Return "Missing Parentheses."
 
         For loop_ControlVariable = 2 To UBound(Words)
-            If IsOperator(Words(loop_ControlVariable)) = True And Words(loop_ControlVariable - 1) = "" And IsOperator(Words(loop_ControlVariable - 2)) = True Then Return "Two operators in a row."
+            If IsOperator(Words(loop_ControlVariable)) = True And IsOperator(Words(loop_ControlVariable - 1)) = True Then Return "Two operators in a row."
         Next loop_ControlVariable
         For loop_ControlVariable = 1 To UBound(Words)
             If Words(loop_ControlVariable) = ")( " Then Return "Back to back Parentheses."

@@ -205,6 +205,9 @@ Public Class ExtraBandTests
             c.TextBox1.Text = "1010"
             Click(c.VistaButton1)
             Assert.Equal("101", c.TextBox2.Text)
+            c.TextBox1.Text = " 1010 "
+            Click(c.VistaButton1)
+            Assert.Equal("101", c.TextBox2.Text)
             Assert.Equal("", f.WStext.Text)
         End Using
     End Sub
@@ -221,9 +224,12 @@ Public Class ExtraBandTests
             n.TextBox25.Text = "12a"
             Click(n.VistaButton1)
             Assert.Equal("1,234,568", n.TextBox27.Text)
-            Type(f.WStext, "1234" & vbCrLf & "abc" & vbCrLf & " 5000000 ")
+            n.TextBox25.Text = "1,234"
+            Click(n.VistaButton1)
+            Assert.Equal("1,234", n.TextBox27.Text)
+            Type(f.WStext, "1234" & vbCrLf & "abc" & vbCrLf & " 5000000 " & vbCrLf & "2,500")
             Click(n.CommandLink1)
-            Assert.Equal("1,234" & vbCrLf & "abc" & vbCrLf & "5,000,000", f.WStext.Text)
+            Assert.Equal("1,234" & vbCrLf & "abc" & vbCrLf & "5,000,000" & vbCrLf & "2,500", f.WStext.Text)
         End Using
     End Sub
 

@@ -53,6 +53,15 @@ Public Class GommaTests
     End Sub
 
     <Fact>
+    Sub NumberBuiltInsConvertHexLettersAndNegativesAndCheckDigits()
+        Using f = NewMain()
+            Click(f.CommandLink1)
+            RunScript(f, Lines("SubMain:", "Data = HEXtoDEC_lbyl(""1F"") & "","" & HEXtoBIN_lbyl(""A"") & "","" & HEXtoOCT_lbyl(""1F"") & "","" & DectoBIN_lbyl(""-5"") & "","" & ConvertBases(""2Z"",16,10)", "End Sub"))
+            Assert.Equal("31,1010,37,-101,", f.WStext.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Sub SortArrayBuiltInSortsTheLines()
         Using f = NewMain()
             Click(f.CommandLink1)

@@ -43,6 +43,21 @@ Public Class TextRulesTests
             Assert.Equal("there is no data", LastMessage)
             Assert.Equal(" ", Run(f, " ", f.VistaButton2, f.ItemAdder1.VistaButton7, f.ItemAdder1.ListBox1, {">"}))
             Assert.Equal("there is no thing", LastMessage)
+            Assert.Equal("", Run(f, "", f.VistaButton3, f.Numbers1.VistaButton1, f.Numbers1.txtStep, "0"))
+            Assert.Equal("The step can't be zero", LastMessage)
+            Run(f, "", f.VistaButton3, f.Numbers1.VistaButton1, f.Numbers1.RadioHex, True, f.Numbers1.txtStep, "")
+            Assert.Equal("The step can't be zero", LastMessage)
         End Using
+    End Sub
+
+    ''' <summary>Conversions and formulas that no tool reaches yet, through the program's own functions.</summary>
+    <Fact>
+    Sub RomanSmallFractionsAndFormulaFunctionsConvert()
+        Assert.Equal("MCMXCIV", ConverNumber.Roman2Dec("1994"))
+        Assert.Equal("0.0001", mbases.ConvertBase("0.0625", mbases.Bases.ebDecimal, mbases.Bases.ebBinary))
+        Assert.Equal("1", ConverNumber.CalcMath("exp(0)", 0, 0))
+        Assert.Equal("2", ConverNumber.CalcMath("floor(2.5)", 0, 0))
+        Assert.Equal("0", ConverNumber.CalcMath("asec(1)", 0, 0))
+        Assert.Equal("Two operators in a row.", ConverNumber.CalcMath("2*+3", 0, 0))
     End Sub
 End Class
