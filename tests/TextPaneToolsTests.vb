@@ -54,7 +54,7 @@ End Module
 Public Class TextPaneToolsTests
     Private ReadOnly Fruit As String = L("apple pie", "banana split", "cherry tart")
 
-    ' ---- Issue 6: the three missing tools and By Number ----
+    ' ---- Lines-Deleter, Replace Line that starts with, Trim, By Number ----
 
     <Fact>
     Sub LinesDeleterDropsOrKeepsLinesThatContainText()
@@ -103,7 +103,7 @@ Public Class TextPaneToolsTests
         End Using
     End Sub
 
-    ' ---- Issue 7: Add Managed ----
+    ' ---- Add Managed ----
 
     <Fact>
     Sub ItemAdderPutsSnippetsInTurnOnTheLeft()
