@@ -2,15 +2,11 @@ Imports System.Data.SqlClient
 Imports System.Security.Cryptography
 Imports Microsoft.VisualBasic
 Imports System.Runtime.InteropServices
-Imports FastColoredTextBoxNS.TextStyle
 Imports FastColoredTextBoxNS
-Imports FastColoredTextBoxNS.Style
 Imports System.Security.Permissions
 Imports System.Security
 Imports System.ComponentModel
 Imports System.Resources
-Imports Fenromex.Tools.DirectorySearch
-Imports Fenromex.Tools
 Partial Public Class CExtractLink
     Public Event Changed(ByVal e As String)
     Public Property DATA

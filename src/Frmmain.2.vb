@@ -1,8 +1,6 @@
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Text
 Imports Vista_Api
-Imports Fenromex.Sources
-Imports SelteMex.Fenromex.Sources.Extensions
 Imports System.Security.AccessControl
 Imports FastColoredTextBoxNS
 Partial Public Class Frmmain
