@@ -69,9 +69,9 @@ Partial Public Class Frmmain
     End Property
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         MyBase.WndProc(m)
-        ' Runs after the base handler so the hit-test result already exists. A result of 1
-        ' (HTCLIENT) is turned into 2 (HTCAPTION), so dragging anywhere in the client area moves
-        ' the window like dragging the title bar.
-        If m.Msg = WM_NCHITTEST AndAlso m.Result.ToInt32 = 1 Then m.Result = New IntPtr(2)
+        ' Runs after the base handler so the hit-test result already exists. HTCLIENT is turned
+        ' into HTCAPTION, so dragging anywhere in the client area moves the window like dragging
+        ' the title bar.
+        If m.Msg = WM_NCHITTEST AndAlso m.Result.ToInt32 = HTCLIENT Then m.Result = New IntPtr(HTCAPTION)
     End Sub
 End Class
