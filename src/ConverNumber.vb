@@ -9,67 +9,68 @@ Module ConverNumber
     Private DriveDword As Integer
     Private Loc As Integer
     Private units(19) As String
-    Private teens(10) As String
+    Private tensWords(10) As String
 
     Function dec2Roman(ByVal nArabicValue As Long) As String
-        Dim Hn As Long, Qd As Long, Hs As Long, Td As Long, Temp As Long, Res As Long, Rs As Long
+        Dim thousands As Long, fiveHundreds As Long, hundreds As Long, fifties As Long
+        Dim tens As Long, fives As Long, ones As Long
         Dim nTemp As Long
         nTemp = nArabicValue
 
         ' The value is split into counts of 1000, 500, 100, 50, 10, 5 and 1, each remainder
-        ' feeding the next step. Example: 1994 gives Hn 1, Qd 1, Hs 4, Td 1, Temp 4, Res 0, Rs 4,
-        ' which becomes MCMXCIV.
-        Hn = nTemp \ 1000            'fix(nTemp / 1000)
-        nTemp = nTemp - Hn * 1000i
-        Qd = nTemp \ 500           'fix(nTemp / 500)
-        nTemp = nTemp - Qd * 500
-        Hs = nTemp \ 100                'fix(nTemp / 100)
-        nTemp = nTemp - Hs * 100
-        Td = nTemp \ 50              'fix(nTemp / 50)
-        nTemp = nTemp - Td * 50
-        Temp = nTemp \ 10                 'fix(nTemp / 10)
-        nTemp = nTemp - Temp * 10
-        Res = nTemp \ 5                  'fix(nTemp / 5)
+        ' feeding the next step. Example: 1994 gives thousands 1, fiveHundreds 1, hundreds 4,
+        ' fifties 1, tens 4, fives 0, ones 4, which becomes MCMXCIV.
+        thousands = nTemp \ 1000            'fix(nTemp / 1000)
+        nTemp = nTemp - thousands * 1000
+        fiveHundreds = nTemp \ 500           'fix(nTemp / 500)
+        nTemp = nTemp - fiveHundreds * 500
+        hundreds = nTemp \ 100                'fix(nTemp / 100)
+        nTemp = nTemp - hundreds * 100
+        fifties = nTemp \ 50              'fix(nTemp / 50)
+        nTemp = nTemp - fifties * 50
+        tens = nTemp \ 10                 'fix(nTemp / 10)
+        nTemp = nTemp - tens * 10
+        fives = nTemp \ 5                  'fix(nTemp / 5)
 
-        nTemp = nTemp - Res * 5
-        Rs = nTemp
+        nTemp = nTemp - fives * 5
+        ones = nTemp
 
         dec2Roman = ""
         ' StrDup repeats "M" once per thousand, so large values give long runs of M.
-        dec2Roman = StrDup(CInt(Hn), "M")
+        dec2Roman = StrDup(CInt(thousands), "M")
 
         ' Four hundreds become a subtractive pair: with a 500 they make 900 (CM), without one they
         ' make 400 (CD). The tens and ones blocks below follow the same rule.
-        If Hs = 4 Then
-            If Qd = 1 Then
+        If hundreds = 4 Then
+            If fiveHundreds = 1 Then
                 dec2Roman = dec2Roman & "CM"
             Else
                 dec2Roman = dec2Roman & "CD"
             End If
         Else
-            dec2Roman = dec2Roman & StrDup(CInt(Qd), "D") & StrDup(CInt(Hs), "C")
+            dec2Roman = dec2Roman & StrDup(CInt(fiveHundreds), "D") & StrDup(CInt(hundreds), "C")
         End If
 
 
-        If Temp = 4 Then
-            If Td = 1 Then
+        If tens = 4 Then
+            If fifties = 1 Then
                 dec2Roman = dec2Roman & "XC"
             Else
                 dec2Roman = dec2Roman & "XL"
             End If
         Else
-            dec2Roman = dec2Roman & StrDup(CInt(Td), "L") & StrDup(CInt(Temp), "X")
+            dec2Roman = dec2Roman & StrDup(CInt(fifties), "L") & StrDup(CInt(tens), "X")
         End If
 
 
-        If Rs = 4 Then
-            If Res = 1 Then
+        If ones = 4 Then
+            If fives = 1 Then
                 dec2Roman = dec2Roman & "IX"
             Else
                 dec2Roman = dec2Roman & "IV"
             End If
         Else
-            dec2Roman = dec2Roman & StrDup(CInt(Res), "V") & StrDup(CInt(Rs), "I")
+            dec2Roman = dec2Roman & StrDup(CInt(fives), "V") & StrDup(CInt(ones), "I")
         End If
     End Function
     Function Roman2Dec(ByVal propertext As String)
@@ -200,7 +201,7 @@ Module ConverNumber
         End If
         ' Multi-line input is split on CR LF and each line is converted on its own. The line
         ' breaks are kept.
-        If value.ToString.Contains(vbNewLine) Then
+        If value.Contains(vbNewLine) Then
             Dim array() As String = Split(value, vbNewLine)
             For i As Long = 0 To UBound(array)
                 array(i) = baseN2dec(array(i), inBase)
@@ -238,9 +239,7 @@ Module ConverNumber
         End If
         Dim returnBase As String = ""
         Dim Digit As Object
-        Dim baseNumber As Object
         Dim Number As Object
-        baseNumber = outBase
         Number = value
         ' A negative value is written as a minus sign and its magnitude.
         If Number < 0 Then Return "-" & dec2baseN(-Number, outBase)
@@ -250,8 +249,8 @@ Module ConverNumber
 
             ' Digits come out least significant first, hence the final StrReverse. Example: 26 in
             ' base 16 gives remainder 10 ("A") and then 1, reversed to "1A".
-            Digit = Number Mod baseNumber
-            Number = Int(Number / baseNumber)
+            Digit = Number Mod outBase
+            Number = Int(Number / outBase)
             If Digit >= 10 Then Digit = Chr(Asc("A") + (Digit - 10)) 'Used for more than base 10 conversions
             returnBase = returnBase & Digit
 
@@ -308,17 +307,17 @@ Module ConverNumber
         units(18) = " EIGHTEEN"
         units(19) = " NINETEEN"
 
-        teens(0) = ""
-        teens(1) = " TEN"
-        teens(2) = " TWENTY"
-        teens(3) = " THIRTY"
-        teens(4) = " FORTY"
-        teens(5) = " FIFTY"
-        teens(6) = " SIXTY"
-        teens(7) = " SEVENTY"
-        teens(8) = " EIGHTY"
-        teens(9) = " NINETY"
-        teens(10) = " HUNDRED"
+        tensWords(0) = ""
+        tensWords(1) = " TEN"
+        tensWords(2) = " TWENTY"
+        tensWords(3) = " THIRTY"
+        tensWords(4) = " FORTY"
+        tensWords(5) = " FIFTY"
+        tensWords(6) = " SIXTY"
+        tensWords(7) = " SEVENTY"
+        tensWords(8) = " EIGHTY"
+        tensWords(9) = " NINETY"
+        tensWords(10) = " HUNDRED"
 
         ' t is always 18 characters: 15 integer digits, the point and two decimals rounded to
         ' cents. The Mid slices below depend on that width. Example: 1234.5 gives
@@ -369,16 +368,16 @@ Module ConverNumber
 
         Dim tens As Integer
         Dim ones As Integer
-        Dim op As Integer
+        Dim tensDigit As Integer
         Dim hundreds As Integer
         Dim sep As String = ""
 
-        ' amt must be three digits: tens is the last two, op the middle one and hundreds the
+        ' amt must be three digits: tens is the last two, tensDigit the middle one and hundreds the
         ' first. Example: "234" gives " TWO HUNDRED AND THIRTY-FOUR". "050" gives " FIFTY" with no
         ' hyphen, since ones is 0.
         tens = CInt(amt.Substring(1, 2))
         ones = CInt(amt.Substring(2, 1))
-        op = CInt(amt.Substring(1, 1))
+        tensDigit = CInt(amt.Substring(1, 1))
 
         hundreds = CInt(amt.Substring(0, 1))
         Dim result As String
@@ -388,10 +387,10 @@ Module ConverNumber
             result = units(tens)
         Else
             result = units(ones)
-            If ones > 0 And op > 0 Then
+            If ones > 0 And tensDigit > 0 Then
                 sep = "-"
             End If
-            result = teens(op) & sep & result.TrimStart
+            result = tensWords(tensDigit) & sep & result.TrimStart
         End If
 
         If hundreds > 0 Then
@@ -519,7 +518,7 @@ Module ConverNumber
             Another -= 1
         Loop
 
-        If String.IsNullOrEmpty(ConvertBases) Then ConvertBases = "0" Else ConvertBases = ConvertBases
+        If String.IsNullOrEmpty(ConvertBases) Then ConvertBases = "0"
 
     End Function
 
