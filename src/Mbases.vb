@@ -224,23 +224,23 @@ Public Class mbases
             ' each later digit.
             lngP = 0
             lngs = 1
-            lngi = 1
-            Do While lngi <= Len(Number)
-                strT = Mid(Number, lngi, vntDLen)
+            lngI = 1
+            Do While lngI <= Len(Number)
+                strT = Mid(Number, lngI, vntDLen)
                 If Left(strT, 1) = "." Then
                     ' A point or minus sign is one character wide, even where digits are three
                     ' wide.
-                    lngi = lngi + 1
+                    lngI = lngI + 1
                     If lngP = 0 Then lngP = 1 Else Err.Raise(ERROR_NUMBER _
                         , "ConvertBase2Dec", "More than one decimal point")
                 ElseIf Left(strT, 1) = "-" Then
-                    lngi = lngi + 1
+                    lngI = lngI + 1
                     ' A minus sign is accepted only before the point and while the accumulated
                     ' value is still zero.
                     If lngP = 0 And dblU = 0 Then lngs = -lngs Else Err.Raise(ERROR_NUMBER _
                        , "ConvertBase2Dec", "Invalid negation")
                 Else
-                    lngi = lngi + vntDLen
+                    lngI = lngI + vntDLen
                     lngn = DeconvertDigit(strT, Base)
                     dblU = dblU * Base + lngn
                     lngP = lngP * Base
@@ -256,7 +256,7 @@ Public Class mbases
         End If
     End Function
     Public Shared Function ConvertBase(Number As String, FromBASE As Bases _
-                                      , Optional ToBASE As Bases = 10& _
+                                      , Optional ToBASE As Bases = Bases.ebDecimal _
                                       , Optional NumDecimals As Long = -1&, Optional Tolerance As Double = 0.000000000000000000000000001, Optional PadTo As Long = 0&) As Object
         Dim dblNN As Double, dblNum As Double
 
