@@ -576,7 +576,6 @@ Module mEncryptions
     ''' </summary>
     Public Function HashGetf(ByVal TextA As String) As String
         Try
-            Dim CT As String = ""
             Dim i As Long
             ' Splits only on CRLF. Text that uses bare LF stays a single entry and is tried as one
             ' path.
@@ -591,8 +590,7 @@ Module mEncryptions
 
                 End Try
             Next
-            CT = Join(TA, vbCrLf)
-            Return CT
+            Return Join(TA, vbCrLf)
         Catch ex As Exception
             Return TextA
         End Try
@@ -605,14 +603,12 @@ Module mEncryptions
     ''' </summary>
     Public Function HashGet(ByVal TextA As String) As String
         Try
-            Dim CT As String = ""
             Dim i As Long
             Dim TA() As String = Split(TextA, vbCrLf)
             For i = LBound(TA) To UBound(TA)
                 TA(i) = getMD5Hash(TA(i))
             Next
-            CT = Join(TA, vbCrLf)
-            Return CT
+            Return Join(TA, vbCrLf)
         Catch ex As Exception
             Return TextA
         End Try
