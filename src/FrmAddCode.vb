@@ -33,7 +33,7 @@ Public Class FrmAddCode
         cmd.Parameters.Add(cmd.CreateParameter).ParameterName = "title"
         cmd.Parameters.Add(cmd.CreateParameter).ParameterName = "code"
         cmd.Parameters.Add(cmd.CreateParameter).ParameterName = "description"
-        cmd.CommandText = "INSERT INTO Codes ([ID] ,[title] ,[code] ,[description] ,[lang]) VALUES (groupid ,title ,code ,description," & X() & ")"
+        cmd.CommandText = "INSERT INTO Codes ([ID] ,[title] ,[code] ,[description] ,[lang]) VALUES (groupid ,title ,code ,description," & LangCode() & ")"
         cmd.Parameters("groupid").Value = GroupID
         cmd.Parameters("title").Value = IIf(TextBox1.Text <> "", TextBox1.Text, DBNull.Value)
         cmd.Parameters("code").Value = IIf(FastColoredTextBox1.Text <> "", FastColoredTextBox1.Text, DBNull.Value)
@@ -56,7 +56,7 @@ Public Class FrmAddCode
     ''' <summary>
     ''' Stored language code: VB 2, C# 0, C++ 1; 0 if none is checked.
     ''' </summary>
-    Function X()
+    Function LangCode()
         If RadioButton1.Checked Then
             Return 2
         ElseIf RadioButton2.Checked Then

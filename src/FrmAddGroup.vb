@@ -9,12 +9,12 @@ Public Class FrmAddGroup
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         ErrorP.Clear()
         Dim cmd As OleDbCommand
-        Dim cvx As Boolean = False
+        Dim thereisblank As Boolean = False
         If TextBox1.Text = "" Then
             ErrorP.SetError(TextBox1, "This is Important Field")
-            cvx = True
+            thereisblank = True
         End If
-        If cvx = True Then
+        If thereisblank = True Then
             Exit Sub
         End If
         cmd = New OleDbCommand
@@ -26,8 +26,8 @@ Public Class FrmAddGroup
 
         End With
         ' OleDb binds parameters by position, so the Add order above must match title then
-        ' description in VALUES. X always returns an integer, so lang can be inlined.
-        cmd.CommandText = "INSERT INTO Groups ([GroupName],[description] ,[lang]) VALUES (title ,description," & X() & ")"
+        ' description in VALUES. LangCode always returns an integer, so lang can be inlined.
+        cmd.CommandText = "INSERT INTO Groups ([GroupName],[description] ,[lang]) VALUES (title ,description," & LangCode() & ")"
         With cmd.Parameters
 
             .Item("title").Value = IIf(TextBox1.Text <> "", TextBox1.Text, DBNull.Value)
@@ -49,7 +49,7 @@ Public Class FrmAddGroup
     ''' <summary>
     ''' Lang code: RadioButton1 gives 2, RadioButton2 gives 0, RadioButton3 gives 1.
     ''' </summary>
-    Function X()
+    Function LangCode()
         If RadioButton1.Checked = True Then
             Return 2
         ElseIf RadioButton2.Checked = True Then

@@ -43,8 +43,8 @@ Public Class FrmCCode
         cmd.Parameters.Add(cmd.CreateParameter()).ParameterName = "zdescription"
         cmd.Parameters.Add(cmd.CreateParameter()).ParameterName = "zpid"
 
-        ' The language is put into the text as a number from X, not passed as a parameter.
-        cmd.CommandText = "UPDATE Codes set [title] = ztitle ,[code] = zcode ,[description] = zdescription ,[lang] = " & X() & " where [PID]=zpid"
+        ' The language is put into the text as a number from LangCode, not passed as a parameter.
+        cmd.CommandText = "UPDATE Codes set [title] = ztitle ,[code] = zcode ,[description] = zdescription ,[lang] = " & LangCode() & " where [PID]=zpid"
         cmd.Parameters("ztitle").Value = IIf(Not TextBox1.Text = "", TextBox1.Text, DBNull.Value)
         cmd.Parameters("zcode").Value = IIf(Not FastColoredTextBox1.Text = "", FastColoredTextBox1.Text, DBNull.Value)
         ' An empty description is stored as NULL.
@@ -66,7 +66,7 @@ Public Class FrmCCode
     ''' Maps the checked button to the stored language number: RadioButton1 gives 2, RadioButton2
     ''' gives 0, RadioButton3 gives 1, and none checked gives 0.
     ''' </summary>
-    Function X()
+    Function LangCode()
         If RadioButton1.Checked Then
             Return 2
         ElseIf RadioButton2.Checked Then
