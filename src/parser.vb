@@ -159,24 +159,24 @@ L0:
     Private Sub DoParentheses()
         Dim i As Long
         Dim Start As Long
-        Dim loop_ControlVariable As Long
+        Dim j As Long
         Do
             ' The last "(" found is the innermost group, because the first ")" after it must close
             ' it.
-            For loop_ControlVariable = 1 To UBound(Parts)
-                If Parts(loop_ControlVariable) = "(" Then Start = loop_ControlVariable
-            Next loop_ControlVariable
+            For j = 1 To UBound(Parts)
+                If Parts(j) = "(" Then Start = j
+            Next j
             ' Start is never reset between passes, so this test can only end the first pass. Later
             ' passes end at the Exit Do below once no ")" remains.
             If Start = 0 Then
                 Exit Sub
             End If
-            For loop_ControlVariable = Start To UBound(Parts)
-                If Parts(loop_ControlVariable) = ")" Then
+            For j = Start To UBound(Parts)
+                If Parts(j) = ")" Then
                     ' Operators inside the group sit at Start+2, Start+4 and so on, and the last
                     ' one sits two before the ")". Example: "( 2 + 3 )" at indices 3..7 gives the
                     ' range 3..5, with "+" at 5.
-                    Call BasicMathRoutine(Start, loop_ControlVariable - 2)
+                    Call BasicMathRoutine(Start, j - 2)
                     ' When a function name precedes "(", DoFunctions removes that name, which
                     ' moves "(" one place left.
                     If DoFunctions(Start) = True Then Start = Start - 1
@@ -193,7 +193,7 @@ L0:
                     ' Indices have shifted, so the search for the next innermost "(" starts over.
                     Continue Do
                 End If
-            Next loop_ControlVariable
+            Next j
             Exit Do
         Loop
 
@@ -762,10 +762,10 @@ L0:
                         T = T - 2
                         Continue Do
                     Case "Nor"
-                        Dim xor1, xor2 As String
-                        xor2 = (Val(Parts(i - 1)))
-                        xor1 = (Val(Parts(i + 1)))
-                        Parts(i - 1) = NorBoolean(xor2, xor1)
+                        Dim nor1, nor2 As String
+                        nor1 = (Val(Parts(i - 1)))
+                        nor2 = (Val(Parts(i + 1)))
+                        Parts(i - 1) = NorBoolean(nor1, nor2)
                         For ii = i To UBound(Parts) - 2
                             Parts(ii) = Parts(ii + 2)
                         Next ii
@@ -789,10 +789,10 @@ L0:
                         T = T - 2
                         Continue Do
                     Case "Xnor"
-                        Dim xor1, xor2 As String
-                        xor2 = (Val(Parts(i - 1)))
-                        xor1 = (Val(Parts(i + 1)))
-                        Parts(i - 1) = XnorBoolean(xor2, xor1)
+                        Dim xnor1, xnor2 As String
+                        xnor1 = (Val(Parts(i - 1)))
+                        xnor2 = (Val(Parts(i + 1)))
+                        Parts(i - 1) = XnorBoolean(xnor1, xnor2)
                         For ii = i To UBound(Parts) - 2
                             Parts(ii) = Parts(ii + 2)
                         Next ii
@@ -1004,7 +1004,7 @@ L0:
     ''' </summary>
     Private Function ParseErr(ByRef Text As String) As String
         Dim Words() As String = {""}
-        Dim loop_ControlVariable As Long
+        Dim i As Long
         GetParts(Text, Words)
 
         ' Input made only of spaces arrives here empty after normalization.
@@ -1012,18 +1012,18 @@ L0:
         ' Only the totals of "(" and ")" are compared.
         If Not GetOccurrences(Text, "(") = GetOccurrences(Text, ")") Then Return "Missing Parentheses."
 
-        For loop_ControlVariable = 2 To UBound(Words)
-            If IsOperator(Words(loop_ControlVariable)) = True And IsOperator(Words(loop_ControlVariable - 1)) = True Then Return "Two operators in a row."
-        Next loop_ControlVariable
-        For loop_ControlVariable = 1 To UBound(Words)
-            If Words(loop_ControlVariable) = ")( " Then Return "Back to back Parentheses."
-        Next loop_ControlVariable
-        For loop_ControlVariable = 1 To UBound(Words)
+        For i = 2 To UBound(Words)
+            If IsOperator(Words(i)) = True And IsOperator(Words(i - 1)) = True Then Return "Two operators in a row."
+        Next i
+        For i = 1 To UBound(Words)
+            If Words(i) = ")( " Then Return "Back to back Parentheses."
+        Next i
+        For i = 1 To UBound(Words)
             ' Every token must be a number, an operator, a function name or a parenthesis.
             ' "orelse" and "andelse" survive normalization but are none of these, so they are
             ' rejected here.
-            If Not IsNumeric(Words(loop_ControlVariable)) And Not IsOperator(Words(loop_ControlVariable)) And Not IsFunction(Words(loop_ControlVariable)) And Not IsParentheses(Words(loop_ControlVariable)) Then Return "Unknown Syntax."
-        Next loop_ControlVariable
+            If Not IsNumeric(Words(i)) And Not IsOperator(Words(i)) And Not IsFunction(Words(i)) And Not IsParentheses(Words(i)) Then Return "Unknown Syntax."
+        Next i
 
         Return ""
     End Function
