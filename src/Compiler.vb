@@ -63,12 +63,12 @@ Public Class cCSharpEvalProvider
             '*** Load the resulting assembly into memory
             loParameters.CompilerOptions = "/t:library"
             loParameters.GenerateInMemory = True
-            Dim stringa As StringBuilder
+            Dim stringa As String
             '*** Now compile the whole thing
             Dim loCompiled As CompilerResults
-            stringa = New StringBuilder(WrapCode(vbCode))
+            stringa = WrapCode(vbCode)
 
-            Debug.WriteLine(stringa.ToString)
+            Debug.WriteLine(stringa)
             Dim toObject As Object = Nothing
             Dim loInstance As Object = Nothing
             Dim toType As Type
@@ -76,7 +76,7 @@ Public Class cCSharpEvalProvider
             Try
                 loCompiled = loCompiler. _
                         CompileAssemblyFromSource(loParameters,
-                                                  stringa.ToString)
+                                                  stringa)
                 ' Each error gets its own message box before the collection is stored. The throw
                 ' then lands in the inner Catch, which returns the error marker.
                 If Not loCompiled.Errors.Count = 0 Then
@@ -206,7 +206,7 @@ Public Class cEval
         parameters.GenerateExecutable = False
         parameters.GenerateInMemory = True
         ' command becomes the operand of Return, so it must be a single VB expression on one line.
-        Dim cvvom As String = _
+        Dim source As String = _
                               "Imports System" & _
                               System.Environment.NewLine & _
                               "Imports System.Math" & _
@@ -240,7 +240,7 @@ Public Class cEval
 
 
         Dim results As CompilerResults = codeProvider.CompileAssemblyFromSource(parameters,
-                                                                                cvvom)
+                                                                                source)
 
 
 
