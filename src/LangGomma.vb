@@ -387,7 +387,6 @@ nexx:
     ''' </summary>
     Sub ProcessCode(ByVal code As String)
         Dim Sp As String() = Split(code, vbNewLine)
-        Dim q As Long = 0
         For x As Long = 0 To UBound(Sp)
 
             Dim i As String = Sp(x)
@@ -415,7 +414,6 @@ nexx:
 
                     End If
                 End If
-                q += 1
                 ' Reports how far through this text the run is: index 2 of 0..4 reports 50. Only
                 ' plain lines report, and a single-line text reports nothing because the divisor
                 ' would be zero.
@@ -977,7 +975,7 @@ nexx:
                     ElseIf Mid(Command, i, 1) = "." Or Mid(Command, i, 1) = "&" Then
                         x = 1 : GoTo tttend
 
-                    ElseIf AllAZText.ToString.Contains(Mid(Command, i, 1).ToUpper) Then
+                    ElseIf AllAZText.Contains(Mid(Command, i, 1).ToUpper) Then
 
                         If x1 = 1 Then x1 = 2
                     End If
@@ -1379,8 +1377,7 @@ nexx:
         ElseIf Head = "CountLines" Then
             ' Splitting empty text returns one empty element, so empty text counts as 1 line; a, a
             ' line break, then b counts as 2.
-            Dim Sp As String() = Split(Syara(0), vbNewLine)
-            Rn = Sp.Length
+            Rn = Split(Syara(0), vbNewLine).Length
 
 
         ElseIf Head = "asciitohex" Then
@@ -1463,15 +1460,11 @@ nexx:
     ''' </summary>
     Public Function BIN2HEX_lbyl(ByVal TextA As String) As String
         Try
-            Dim FN As String = ""
             Dim sp As String() = Split(TextA, vbNewLine)
             For x As Long = LBound(sp) To UBound(sp)
                 If IsNumeric(Trim(sp(x))) Then sp(x) = dec2baseN(baseN2dec(sp(x), 2), 16)
             Next
-            FN = Join(sp, vbNewLine)
-
-
-            Return FN
+            Return Join(sp, vbNewLine)
         Catch ex As Exception
             Return TextA
         End Try
@@ -1480,7 +1473,6 @@ nexx:
     Sub SaveFile(ByVal filename As String, ByVal ASX As String)
         Dim oo As Integer
         oo = FreeFile()
-        Dim strSave As String = ASX
         ' An empty file name writes nothing.
         If filename <> "" Then
 
@@ -1489,7 +1481,7 @@ nexx:
             If IO.File.Exists(filename) Then Kill(filename)
             FileOpen(oo, filename, OpenMode.Binary, OpenAccess.Write)
             ' In Binary mode FilePut writes the string's characters with no length prefix.
-            FilePut(oo, strSave)
+            FilePut(oo, ASX)
             FileClose(oo)
 
         End If
