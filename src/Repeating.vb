@@ -20,15 +20,15 @@ Public Class Repeating
 
     Private Sub CommandLink2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CommandLink2.Click
         Dim j As Long
-        Dim joined() As String
-        joined = Split(DATA, vbCrLf)
+        Dim lines() As String
+        lines = Split(DATA, vbCrLf)
 
-        For j = 0 To UBound(joined)
-            joined(j) = joined(j) & IIf(CheckBox2.Checked, vbCrLf, "") & StrDupString(CInt(Val(TextBox34.Text)), joined(j) & IIf(CheckBox2.Checked, vbCrLf, ""))
+        For j = 0 To UBound(lines)
+            lines(j) = lines(j) & IIf(CheckBox2.Checked, vbCrLf, "") & StrDupString(CInt(Val(TextBox34.Text)), lines(j) & IIf(CheckBox2.Checked, vbCrLf, ""))
         Next
 
         ' Split dropped every CrLf, so with the box unchecked all lines run together.
-        DATA = Join(joined, "")
+        DATA = Join(lines, "")
 
     End Sub
 End Class

@@ -24,7 +24,7 @@ Public Class byLine
             fmt = Replace(fmt, vbNullChar, "\")
 
             If CheckBox6.Checked = True Then
-                Dim ob(0) As nnn
+                Dim ob(0) As ReplaceRule
                 Dim c As Long = 0
                 ' Each %R{text&&old&&new} becomes a NUL placeholder, and the placeholders are then
                 ' filled in order, one per rule.
@@ -52,7 +52,7 @@ Public Class byLine
         Next
         DATA = Join(atxt, vbCrLf)
     End Sub
-    Structure nnn
+    Structure ReplaceRule
         Dim R1 As String
         Dim R2 As String
         Dim R3 As String

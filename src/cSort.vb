@@ -29,12 +29,11 @@ Public Class cSort
         Next x
 
         Dim Level() As String = New String(0) {""}
-        ' This local array hides the DATA property, which is reached through Me below.
-        Dim DATA() As String = New String(0) {""}
-        Dim cnt As Long = tree.SortItems(False, DATA, Level)
+        Dim sorted() As String = New String(0) {""}
+        tree.SortItems(False, sorted, Level)
 
         ' Each assignment raises Changed, so one click reports twice.
-        Me.DATA = Join(DATA, delim)
+        Me.DATA = Join(sorted, delim)
         Me.DATA = Mid(Me.DATA, Len(delim) + 1)
     End Sub
 End Class
