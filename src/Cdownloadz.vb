@@ -48,8 +48,8 @@ Public Class Cdownloadz
 
                 ' A failing link is swallowed so the rest still download.
                 Try
-                    AddHandler Downloader(i).FileDownloadSizeObtained, New WebFileDownloader.FileDownloadSizeObtainedEventHandler(AddressOf _Downloader_FileDownloadSizeObtained)
-                    AddHandler Downloader(i).AmountDownloadedChanged, New WebFileDownloader.AmountDownloadedChangedEventHandler(AddressOf _Downloader_AmountDownloadedChanged)
+                    AddHandler Downloader(i).FileDownloadSizeObtained, AddressOf _Downloader_FileDownloadSizeObtained
+                    AddHandler Downloader(i).AmountDownloadedChanged, AddressOf _Downloader_AmountDownloadedChanged
                     Downloader(i).DownloadFileWithProgress(singleURL, fold.TrimEnd("\"c))
                 Catch ex As Exception
 
@@ -66,7 +66,7 @@ Public Class Cdownloadz
         BackgroundWorker1.ReportProgress(0)
         ' The size travels as UserState with progress 0, so Value is already 0 when Maximum
         ' changes to the new file's size.
-        BackgroundWorker1.ReportProgress(0, Fix(iFileSize) \ unit)
+        BackgroundWorker1.ReportProgress(0, iFileSize \ unit)
 
     End Sub
     Function GetNameOfdownloadlink(ByRef URL As String)

@@ -1,8 +1,7 @@
 Public Class GrJoin
 
 
-    Public Delegate Sub ChangedEventHandler(ByVal e As String)
-    Public Event Changed As ChangedEventHandler
+    Public Event Changed(ByVal e As String)
 
     Private _data As String
     Public Property DATA As Object
@@ -43,10 +42,10 @@ Public Class GrJoin
             ' line rather than being dropped.
             If e.Argument(3)(0) = True AndAlso ((x > UBound(ArrL) OrElse ArrL(x) = "") And (x > UBound(ArrR) OrElse ArrR(x) = "")) Then
             Else
-                If Val(x) <= UBound(ArrL) Then Cuttf = ArrL(x)
+                If x <= UBound(ArrL) Then Cuttf = ArrL(x)
 
                 Cuttf = Cuttf & e.Argument(2)(0)
-                If Val(x) <= UBound(ArrR) Then Cuttf = Cuttf & ArrR(x)
+                If x <= UBound(ArrR) Then Cuttf = Cuttf & ArrR(x)
             End If
 
             ' The joined line overwrites the entry in the longer array, which becomes the result.

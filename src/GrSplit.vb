@@ -11,7 +11,7 @@ Public Class GrSplit
         End Get
         Set(ByVal value)
             _data = value
-            RaiseEvent Changed(CType(_data, String))
+            RaiseEvent Changed(_data)
         End Set
     End Property
     Private Sub CommandLink1_Click(sender As System.Object, e As System.EventArgs) Handles CommandLink1.Click
