@@ -22,7 +22,7 @@ Partial Public Class CExtractLink
     Private Sub VistaButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VistaButton1.Click
         For Each it In If(ExtractLinks(TextBox1.Text), New List(Of String))
             ' Each assignment raises Changed, once per link.
-            DATA = DATA & Chr(13) & Chr(10) & it
+            DATA = DATA & vbCrLf & it
         Next
     End Sub
 
@@ -52,12 +52,12 @@ Partial Public Class CExtractLink
 
         ' Skips a link already written in this run: DATAS holds each one on its own line and is
         ' emptied when a run starts.
-        If String.IsNullOrEmpty(DATAS) = False AndAlso (DATAS & Chr(13) & Chr(10)).Contains(Chr(13) & Chr(10) & e.UserState & Chr(13) & Chr(10)) = True Then
+        If String.IsNullOrEmpty(DATAS) = False AndAlso (DATAS & vbCrLf).Contains(vbCrLf & e.UserState & vbCrLf) = True Then
             Exit Sub
         End If
-        DATAS = DATAS & Chr(13) & Chr(10) & e.UserState
+        DATAS = DATAS & vbCrLf & e.UserState
         ' Appends, so earlier file content is kept.
-        My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, Chr(13) & Chr(10) & e.UserState, True)
+        My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, vbCrLf & e.UserState, True)
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
