@@ -100,7 +100,6 @@ Module basTextEditor
         Return result
     End Function
     Public Sub ExtractAllLinks(Mex As CExtractLink, ByVal url As String, ByVal Forums As Boolean, Optional ByVal tol As Label = Nothing)
-        Dim RuslArr As New List(Of String)
         Dim Data As New List(Of String)
         Try
             ' ExtractLinks returns Nothing when the download fails. For Each then throws, and the
@@ -174,7 +173,7 @@ Module basTextEditor
         Next
         Dim s() As String = {""}
         Dim sf() As String = {""}
-        Dim ifx As Long = clstree.SortItems(False, sf, s)
+        clstree.SortItems(False, sf, s)
         Dim MainStr As String = Join(sf, vbNewLine)
         MainStr = Mid(MainStr, 3)
         Return MainStr
@@ -503,12 +502,11 @@ Module basTextEditor
         ElseIf Trim(value) = "" Then
             result = expression
         Else
-            Dim b As String = value
             Dim a() As String = Split(expression, vbNewLine)
             For c As Integer = LBound(a) To UBound(a)
                 If Trim(a(c)) = "" Then
                 Else
-                    a(c) &= b
+                    a(c) &= value
                 End If
             Next
             result = Join(a, vbNewLine)
@@ -976,7 +974,7 @@ Module basTextEditor
         Dim splita() As String = Split(maRw, vbNewLine)
         maRw = String.Empty
         For i As Long = 0 To UBound(splita)
-            For j As Long = CLng(i) * 1 + 1 To UBound(splita)
+            For j As Long = i + 1 To UBound(splita)
                 If splita.GetValue(i).Equals(splita.GetValue(j)) And InStr(Checkit, ":::<" & splita(j) & ">:::") = 0 Then
                     Checkit = Checkit & ":::<" & splita(j) & ">:::"
                     strb = strb & splita(i) & vbNewLine
@@ -1066,24 +1064,24 @@ Module basTextEditor
     ''' failure returns "".
     ''' </summary>
     Function GetSourceHTML(ByVal Uri As String)
-        Dim RURL As String = ""
+        Dim html As String = ""
         Dim WebRequester = New Net.WebClient
         WebRequester.Encoding = System.Text.Encoding.UTF8
         Try
-            RURL = WebRequester.DownloadString(Uri)
+            html = WebRequester.DownloadString(Uri)
             ' Val skips the space, so this is Chr(10), the line feed.
             Dim cx = Chr(Val("&h 0a"))
-            RURL = RURL.ToString.Replace(cx, vbNewLine)
+            html = html.Replace(cx, vbNewLine)
         Catch ex As Exception
             Try
-                RURL = WebRequester.DownloadString(Uri)
+                html = WebRequester.DownloadString(Uri)
                 Dim cx = Chr(Val("&h 0a"))
-                RURL = RURL.ToString.Replace(cx, vbNewLine)
+                html = html.Replace(cx, vbNewLine)
             Catch ex1 As Exception
 
             End Try
         End Try
-        Return RURL
+        Return html
     End Function
     ''' <summary>
     ''' Like joinlbyl, but a pair where either line is empty gives an empty line, so line positions
@@ -1099,11 +1097,11 @@ Module basTextEditor
                 For i As Long = 0 To UBound(TextB)
                     If (i <= UBound(TextB) AndAlso TextB(i) = "") Or (i <= UBound(TextE) AndAlso TextE(i) = "") Then
                     Else
-                        If Val(i) <= UBound(TextB) Then
+                        If i <= UBound(TextB) Then
                             MainString &= TextB(i)
                         End If
                         MainString &= Charr
-                        If Val(i) <= UBound(TextE) Then
+                        If i <= UBound(TextE) Then
                             MainString &= TextE(i)
                         End If
                     End If
@@ -1113,11 +1111,11 @@ Module basTextEditor
                 For i As Long = 0 To UBound(TextE)
                     If (i <= UBound(TextB) AndAlso TextB(i) = "") Or (i <= UBound(TextE) AndAlso TextE(i) = "") Then
                     Else
-                        If Val(i) <= UBound(TextB) Then
+                        If i <= UBound(TextB) Then
                             MainString &= TextB(i)
                         End If
                         MainString &= Charr
-                        If Val(i) <= UBound(TextE) Then
+                        If i <= UBound(TextE) Then
                             MainString &= TextE(i)
                         End If
                     End If
@@ -1163,11 +1161,11 @@ Module basTextEditor
 
                         End Try
                     End Try
-                    If Val(i) <= UBound(TextB) Then
+                    If i <= UBound(TextB) Then
                         MainString &= TextB(i)
                     End If
                     MainString &= Charr
-                    If Val(i) <= UBound(TextE) Then
+                    If i <= UBound(TextE) Then
                         MainString &= TextE(i)
                     End If
 NextLine1:
@@ -1195,11 +1193,11 @@ NextLine1:
 
                         End Try
                     End Try
-                    If Val(i) <= UBound(TextB) Then
+                    If i <= UBound(TextB) Then
                         MainString &= TextB(i)
                     End If
                     MainString &= Charr
-                    If Val(i) <= UBound(TextE) Then
+                    If i <= UBound(TextE) Then
                         MainString &= TextE(i)
                     End If
 NextLine2:
@@ -1217,8 +1215,8 @@ NextLine2:
     ''' reached. Results come in order, with repeats.
     ''' </summary>
     Function extract_Emails(ByVal MySource As String) As String
-        Dim Pattern As String
-        Pattern = ""
+        Dim emails As String
+        emails = ""
 
         ' Clean up the HTML text
         Dim SrcLen, I As Integer
@@ -1246,15 +1244,15 @@ NextLine2:
                 tmpt &= Mid(sb.ToString(), i, 1)
             Else
                 If tmpt.Contains("@") Then
-                    Pattern = Pattern & tmpt & vbNewLine
+                    emails = emails & tmpt & vbNewLine
                 End If
                 tmpt = ""
             End If
         Next
-        If Not Pattern = "" Then
-            Pattern = Mid(Pattern, 1, Pattern.Length - 2)
+        If Not emails = "" Then
+            emails = Mid(emails, 1, emails.Length - 2)
         End If
-        Return Pattern
+        Return emails
     End Function
     Function GetmainURI(ByVal Urii As String) As String
         Urii = Urii.Replace("http://", "")
@@ -1279,7 +1277,6 @@ NextLine2:
     ''' StreamReader.
     ''' </summary>
     Function ProcessCommandc(ByVal Text As String, ByVal command As String)
-        Dim cs1 = New VBCodeProvider()
         Dim mu As String = IO.Path.Combine(IO.Path.GetTempPath(), "TestMu")
         My.Computer.FileSystem.WriteAllText(mu, Text, False)
         command = "string mainText = null;" & vbNewLine & _
@@ -1304,7 +1301,6 @@ NextLine2:
     ''' "ERROR" is treated the same way.
     ''' </summary>
     Function ProcessCommand(ByVal Text As String, ByVal command As String)
-        Dim cs = New VBCodeProvider()
         Dim mu As String = IO.Path.Combine(IO.Path.GetTempPath(), "TestMu")
         My.Computer.FileSystem.WriteAllText(mu, Text, False)
         command = "Dim mainText as string" & vbNewLine & _
@@ -1349,8 +1345,7 @@ NextLine2:
     ''' <summary>
     ''' Same contract as CompileAndRunCode, through cCSharpEvalProvider.
     ''' </summary>
-    Function CompileAndRunCodec(ByVal VBCodeToExecute As String)
-        Dim Ftype As String
+    Function CompileAndRunCodec(ByVal codeToExecute As String)
         Dim Rtnval As String = ""
 
         Try
@@ -1358,25 +1353,20 @@ NextLine2:
             ' Invoke the "Eval" method. This causes the
             ' expression to be evaluated, and there doesn't
             ' really have to be a result.
-            Dim RetVal As Object = eval.Eval(VBCodeToExecute)
+            Dim RetVal As Object = eval.Eval(codeToExecute)
 
             If eval.CompilerErrors.Count() <> 0 Then
                 System.Diagnostics.Debug.WriteLine("CompileAndRunCode: Compile Error Count = " & eval.CompilerErrors.Count())
                 System.Diagnostics.Debug.WriteLine(eval.CompilerErrors(0))
                 Return "ERROR"
             Else
-                Dim typ As System.Type
-                typ = RetVal.GetType()
-                If typ.ToString() = "System.String" Then
-                    Ftype = typ.ToString
+                If RetVal.GetType().ToString() = "System.String" Then
                     Rtnval = Convert.ToString(RetVal)
                 Else
                 End If
             End If
 
         Catch ex As Exception
-            Dim exceptionMessage As String = _
-                String.Format("{0}", ex.Message)
         End Try
         Return Rtnval
     End Function
@@ -1385,7 +1375,6 @@ NextLine2:
     ''' Nothing result, or an exception at run time gives "", and the exception message is dropped.
     ''' </summary>
     Function CompileAndRunCode(ByVal VBCodeToExecute As String)
-        Dim Ftype As String
         Dim Rtnval As String = ""
 
         Try
@@ -1400,18 +1389,13 @@ NextLine2:
                 System.Diagnostics.Debug.WriteLine(eval.CompilerErrors(0))
                 Return "ERROR"
             Else
-                Dim typ As System.Type
-                typ = RetVal.GetType()
-                If typ.ToString() = "System.String" Then
-                    Ftype = typ.ToString
+                If RetVal.GetType().ToString() = "System.String" Then
                     Rtnval = Convert.ToString(RetVal)
                 Else
                 End If
             End If
 
         Catch ex As Exception
-            Dim exceptionMessage As String = _
-                String.Format("{0}", ex.Message)
         End Try
         Return Rtnval
     End Function
@@ -1574,16 +1558,16 @@ NextLine2:
     ''' is cut, not what is kept. Example: ("abcdef", 2, 1) gives "bcde".
     ''' </summary>
     Function substr(ByVal stringx As String, ByVal start As Long, Optional ByVal length As Long = 0)
-        Dim slen As Object
+        Dim rest As Object
         Try
-            slen = Mid(stringx, start)
+            rest = Mid(stringx, start)
         Catch ex As Exception
-            slen = stringx
+            rest = stringx
         End Try
         ' Throws when length is larger than what is left. substrlbyl catches that and keeps the
         ' line.
-        slen = Mid(slen, 1, Len(slen) - length)
-        Return slen
+        rest = Mid(rest, 1, Len(rest) - length)
+        Return rest
     End Function
     ''' <summary>
     ''' searchFileName may hold several patterns separated by ';', such as "*.txt;*.log". Files of
