@@ -49,13 +49,13 @@ Partial Public Class Frmmain
         For Each box In {PRo2o1.TextBox13, PRo2o1.TextBox14, Ro2m1.TextBox13, Ro2m1.TextBox14, GrJoin1.TextBox6, GrJoin1.TextBox7,
                          Ro2o1.TextBox13, Ro2o1.TextBox14, Ro2oF1.TextBox13, Ro2oF1.TextBox14, Ra2a1.TextBox41, Ra2a1.TextBox42,
                          Ro2C1.TextBox14, Ro2oL1.TextBox14, Ro2oLL1.TextBox14, Ro2ob1.TextBox14, GrSplit1.TextBox12}
-            AddHandler box.KeyDown, AddressOf ListBox_KeyDown
+            AddHandler box.KeyDown, AddressOf MultiLineBox_KeyDown
         Next
         NaviBar2.ActiveBand = NaviBand1
         NaviBar2.VisibleLargeButtons = My.Settings.ButShow
     End Sub
-    ''' <summary>A typed Enter in a tool's list box puts CRLF in, as on Windows.</summary>
-    Private Sub ListBox_KeyDown(sender As Object, e As KeyEventArgs)
+    ''' <summary>A typed Enter in a tool's multi-line box puts CRLF in, as on Windows.</summary>
+    Private Sub MultiLineBox_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
             sender.SelectedText = vbCrLf
             e.SuppressKeyPress = True
@@ -121,7 +121,6 @@ Partial Public Class Frmmain
     End Sub
 
     Private Sub WStext_KeyUp(sender As Object, e As KeyEventArgs) Handles WStext.KeyUp
-        Dim tg = WStext.Selection.Start
         ' The text is captured on KeyDown, so only keys that actually change the text add a
         ' history entry. Mode 2 keeps the typed text in the box instead of reassigning it.
         If tmpDataing = WStext.Text Then
@@ -138,15 +137,13 @@ Partial Public Class Frmmain
     End Sub
 
     Private Sub BckButton_Click(sender As System.Object, e As System.EventArgs) Handles BckButton.Click
-        Dim textbuff As String
         If memText.Count = 0 Then Exit Sub
         ' Clamped at the first entry, so pressing Back again keeps showing entry 0. It never adds
         ' history.
         If currentindex > 0 Then
             currentindex -= 1
         End If
-        textbuff = memText(currentindex)
-        WStext.Text = textbuff
+        WStext.Text = memText(currentindex)
         ' Rebuilds the hex view even when it is hidden, so both views stay in step with the
         ' restored text.
         ShowHex()
@@ -154,14 +151,12 @@ Partial Public Class Frmmain
     End Sub
 
     Private Sub NextButton_Click(sender As System.Object, e As System.EventArgs) Handles NextButton.Click
-        Dim textbuff As String
         If memText.Count = 0 Then Exit Sub
         ' Clamped at the last entry, so pressing Next at the end reshows the newest text.
         If currentindex < memText.Count - 1 Then
             currentindex += 1
         End If
-        textbuff = memText(currentindex)
-        WStext.Text = textbuff
+        WStext.Text = memText(currentindex)
         ShowHex()
 
         _TextChanged(Nothing, Nothing)
@@ -373,9 +368,7 @@ Partial Public Class Frmmain
         End If
     End Sub
     Public Function TextStringToByteArray(ByRef str As String) As Byte()
-        Dim enc As System.Text.Encoding
-        enc = System.Text.Encoding.Default
-        Return enc.GetBytes(str)
+        Return System.Text.Encoding.Default.GetBytes(str)
     End Function
 
     Public Sub ShowHex()
