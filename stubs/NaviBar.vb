@@ -1,6 +1,6 @@
 ' Stand-in for the outside navigation bar control library Fenromex.NavigationBar
 ' (NaviBar, NaviBand, NaviGroup), which no registry here serves. Written from its callers in
-' SelteMex (Frmmain.Designer.vb, Frmmain.2.vb, Frmmain.3.vb) only, with just the members they use:
+' SelteMex (the Frmmain files) only, with just the members they use:
 ' an Outlook-like bar (caption header, the active band's client area, band buttons at the bottom:
 ' the first VisibleLargeButtons large, the rest small icons in a strip) and collapsible groups.
 Imports System.ComponentModel
