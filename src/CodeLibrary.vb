@@ -156,7 +156,6 @@ Public Class CodeLibrary
         End If
 
     End Sub
-    Dim EditedGroupId As String
     Private Sub ListView1_AfterLabelEdit(sender As System.Object, e As System.Windows.Forms.LabelEditEventArgs) Handles ListView1.AfterLabelEdit
         ' A null label means the edit was cancelled or the text did not change, so nothing is
         ' written.
@@ -173,8 +172,7 @@ Public Class CodeLibrary
         cmd.Parameters("zGroupName").Value = e.Label
         ' The edited item's key, "G<Id>", gives the group Id, whether the edit began from Rename or
         ' on the label itself.
-        EditedGroupId = Mid(ListView1.Items(e.Item).Name, 2)
-        cmd.Parameters("zID").Value = CInt(EditedGroupId)
+        cmd.Parameters("zID").Value = CInt(Mid(ListView1.Items(e.Item).Name, 2))
         ' The connection is opened only if it is closed and is closed again after the command.
         If conax.con.State = ConnectionState.Closed Then
             conax.con.Open()
@@ -185,7 +183,6 @@ Public Class CodeLibrary
     End Sub
 
     Private Sub MenuItem3_Click(sender As System.Object, e As System.EventArgs) Handles MenuItem3.Click
-        EditedGroupId = Mid(ListView1.SelectedItems(0).Name, 2)
         ListView1.SelectedItems(0).BeginEdit()
     End Sub
 
