@@ -16,8 +16,9 @@ Public Class Ra2a
         If InStr(DATA, TextBox41.Text) Then
             If InStr(DATA, TextBox42.Text) Then
                 Dim ff As String
-                Dim Tm As String = "@354B68678567546456568679875"
-                Dim Tmp As String = "@4565475676867985675467569676"
+                ' Private-use characters, which no keyboard types, so no item can match inside a placeholder.
+                Dim Tm As String = ChrW(&HE000)
+                Dim Tmp As String = ChrW(&HE001)
                 ff = DATA
                 ' Both texts become placeholders before being restored, so no step rematches text
                 ' inserted earlier: "cat dog" becomes "dog cat".

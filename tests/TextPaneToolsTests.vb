@@ -173,6 +173,8 @@ Public Class TextPaneToolsTests
     Sub AlternationSwapsTwoTexts()
         Using f = NewMain()
             Assert.Equal(L("dog and cat", "cat"), Run(f, L("cat and dog", "dog"), f.VistaButton5, f.Ra2a1.VistaButton2, f.Ra2a1.TextBox41, "cat", f.Ra2a1.TextBox42, "dog"))
+            ' A one-character item is not matched inside the other item's placeholder.
+            Assert.Equal(L("b1 a2", "a3 b4"), Run(f, L("a1 b2", "b3 a4"), f.VistaButton5, f.Ra2a1.VistaButton2, f.Ra2a1.TextBox41, "a", f.Ra2a1.TextBox42, "b"))
         End Using
     End Sub
 
